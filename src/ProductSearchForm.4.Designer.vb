@@ -1,0 +1,51 @@
+Partial Class ProductSearchForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbo最終売上T As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl最終売上から As System.Windows.Forms.Label
+    Friend WithEvents cbo最終売上F As System.Windows.Forms.ComboBox
+    Friend WithEvents txt最終売上T As NnsTextBox.NnsTextBox
+    Friend WithEvents txt最終売上F As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl最終売上 As System.Windows.Forms.Label
+    Friend WithEvents lblカラーから As System.Windows.Forms.Label
+    Friend WithEvents cboカラーT As System.Windows.Forms.ComboBox
+    Friend WithEvents cboカラーF As System.Windows.Forms.ComboBox
+    Friend WithEvents txtカラーT As NnsTextBox.NnsTextBox
+    Friend WithEvents txtカラーF As NnsTextBox.NnsTextBox
+    Friend WithEvents lblカラー As System.Windows.Forms.Label
+    Friend WithEvents lblカラーF As System.Windows.Forms.Label
+    Friend WithEvents lblカラーT As System.Windows.Forms.Label
+    Friend WithEvents lblサイズから As System.Windows.Forms.Label
+    Friend WithEvents cboサイズT As System.Windows.Forms.ComboBox
+    Friend WithEvents cboサイズF As System.Windows.Forms.ComboBox
+    Friend WithEvents txtサイズT As NnsTextBox.NnsTextBox
+    Friend WithEvents txtサイズF As NnsTextBox.NnsTextBox
+    Friend WithEvents lblサイズ As System.Windows.Forms.Label
+    Friend WithEvents lblサイズF As System.Windows.Forms.Label
+    Friend WithEvents lblサイズT As System.Windows.Forms.Label
+    Friend WithEvents lbl商品F As System.Windows.Forms.Label
+    Friend WithEvents lbl商品T As System.Windows.Forms.Label
+    Friend WithEvents txtメーカー名称 As NnsTextBox.NnsTextBox
+    Friend WithEvents lblメーカー名称 As System.Windows.Forms.Label
+    Friend WithEvents lbl速報在庫から As System.Windows.Forms.Label
+    Friend WithEvents txt速報在庫T As NnsTextBox.NnsTextBox
+    Friend WithEvents txt速報在庫F As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl速報在庫 As System.Windows.Forms.Label
+    Friend WithEvents lbl季節から As System.Windows.Forms.Label
+    Friend WithEvents cbo季節T As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo季節F As System.Windows.Forms.ComboBox
+    Friend WithEvents txt季節T As NnsTextBox.NnsTextBox
+    Friend WithEvents txt季節F As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl季節 As System.Windows.Forms.Label
+    Friend WithEvents lbl季節F As System.Windows.Forms.Label
+    Friend WithEvents lbl季節T As System.Windows.Forms.Label
+    Friend WithEvents lblカラー名称から As System.Windows.Forms.Label
+    Friend WithEvents txtカラー名称T As NnsTextBox.NnsTextBox
+    Friend WithEvents txtカラー名称F As NnsTextBox.NnsTextBox
+    Friend WithEvents lblカラー名称 As System.Windows.Forms.Label
+    Friend WithEvents lblサイズ名称から As System.Windows.Forms.Label
+    Friend WithEvents txtサイズ名称T As NnsTextBox.NnsTextBox
+    Friend WithEvents txtサイズ名称F As NnsTextBox.NnsTextBox
+    Friend WithEvents lblサイズ名称 As System.Windows.Forms.Label
+    Friend WithEvents cbo免税区分T As System.Windows.Forms.ComboBox
+End Class
