@@ -3,29 +3,6 @@ Option Strict On
 Partial Public Class ProductSearchForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents CntFP As cntFkeyPanel.cntFkeyPanel
-    Friend WithEvents cbo仕入T As System.Windows.Forms.ComboBox
-    Friend WithEvents cbo仕入F As System.Windows.Forms.ComboBox
-    Friend WithEvents txt仕入T As NnsTextBox.NnsTextBox
-    Friend WithEvents txt仕入F As NnsTextBox.NnsTextBox
-    Friend WithEvents lbl仕入F As System.Windows.Forms.Label
-    Friend WithEvents lbl仕入T As System.Windows.Forms.Label
-    Friend WithEvents cboメーカT As System.Windows.Forms.ComboBox
-    Friend WithEvents cboメーカF As System.Windows.Forms.ComboBox
-    Friend WithEvents txtメーカT As NnsTextBox.NnsTextBox
-    Friend WithEvents txtメーカF As NnsTextBox.NnsTextBox
-    Friend WithEvents lblメーカF As System.Windows.Forms.Label
-    Friend WithEvents lblメーカT As System.Windows.Forms.Label
-    Friend WithEvents txt品番T As NnsTextBox.NnsTextBox
-    Friend WithEvents txt品番F As NnsTextBox.NnsTextBox
-    Friend WithEvents lbl品番F As System.Windows.Forms.Label
-    Friend WithEvents lbl品番T As System.Windows.Forms.Label
-    Friend WithEvents cboサイズT As System.Windows.Forms.ComboBox
-    Friend WithEvents cboサイズF As System.Windows.Forms.ComboBox
-    Friend WithEvents txtサイズT As NnsTextBox.NnsTextBox
-    Friend WithEvents txtサイズF As NnsTextBox.NnsTextBox
-    Friend WithEvents lblサイズF As System.Windows.Forms.Label
-    Friend WithEvents lblサイズT As System.Windows.Forms.Label
 
 #Region "サイズ変更時処理"
 

@@ -23,6 +23,8 @@ Partial Public Class ProductSearchForm
         ' into slot 20, which fncMenzei_Nm_Get checks, and its Flag of 0001 enables that lookup.
         mXml画面定義.Xml免税区分 = "Dummy,免税区分  :　   ,0001,020,0040,0250,0007,0001,0000,00000,0000,免税区分      ,000000001,0000000000000,000000000000009,0000000001,00000001,免税区分を設定してください。　０：通常　１：一般物品　２：消耗品　９：部門に準ずる, ,"
 
+        mXml画面定義.Xml発注タイプ = "Dummy,発注タイプ :    ,0001,021,0040,0330,0021,0001,0000,00000,0000,発注タイプ    ,000000001,0000000000000,000000000000009,0000000001,00000001,発注タイプを設定してください。　０－９                       ,                  ,"
+
         mXml画面定義.Xml担当者 = "Dummy,担当者*:        ,0001,008,0500,0010,0009,0001,0014,00000,0002,担当者        ,000000001,0000000000000,000000000099999,0000000005,00000001,担当者番号を設定してください。　０－９９９９９               ,                  ,"
         mXml画面定義.Xml棚番号 = "Dummy,棚番号*: 　　　 ,0001,009,0500,0050,0010,0001,0000,00000,0000,棚番号　      ,000000001,0000000000000,000000099999999,0000000008,00000001,棚番号を設定してください。　０－９９９９                     ,                  ,"
         mXml画面定義.Xml登録日付 = "Dummy,登録日付 : 　 ,0001,010,0500,0090,0011,0001,0900,00000,0000,登録日付　　　,000000001,0000000000000,000000099999999,0000000010,00000001,登録日付を設定してください。　０－９９９９９９９９           ,                  ,"
@@ -163,8 +165,6 @@ Partial Public Class ProductSearchForm
         strData = Split(mXml画面定義.Xml免税区分, ",")
         sub各項目定義変換処理(strData, 20)
 
-        ' Unlike the optional fields above, this one has no Nothing check. An empty value splits
-        ' to a single element, and reading column 1 then raises IndexOutOfRangeException.
         strData = Split(mXml画面定義.Xml発注タイプ, ",")
         sub各項目定義変換処理(strData, 21)
 
