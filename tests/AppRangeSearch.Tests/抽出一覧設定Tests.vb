@@ -1,0 +1,155 @@
+Imports System.IO
+Imports System.Linq
+Imports System.Text
+Imports Oracle.DataAccess.Client
+
+''' <summary>
+''' F11 抽出、F6 前回抽出取消、F12 商品一覧 (一覧と CSV)、F17 画面設定
+''' </summary>
+Public Class 抽出一覧設定Tests
+
+    '会社 1 の削除されていない商品の件数 (条件は追加の WHERE)
+    Private Function fnc商品件数(ByVal strWhere As String) As Integer
+        Dim cmd As New OracleCommand With {.Connection = gcnnMate,
+            .CommandText = "SELECT COUNT(*) AS CNT FROM SYOHN WHERE KAISYA = 1 AND DELDATE = 0" & strWhere}
+        Dim dtr As OracleDataReader = cmd.ExecuteReader()
+        dtr.Read()
+        fnc商品件数 = CInt(dtr("CNT"))
+        dtr.Close()
+    End Function
+
+    '部門 From/To を入れて F11
+    Private Sub sub部門抽出(ByVal frm As ProductSearchForm, ByVal strF As String, ByVal strT As String)
+        frm.txt部門F.Text = strF
+        frm.txt部門T.Text = strT
+        frm.CntFP.cntFkey_Down_Chk(11)
+    End Sub
+
+    'モーダル画面 T を開く操作をし、開いたらタイマーから actDialog を実行して閉じる
+    Private Sub subモーダル操作(Of T As Form)(ByVal actOpen As Action, ByVal actDialog As Action(Of T))
+        Dim exErr As Exception = Nothing
+        Dim blnDone As Boolean = False
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                 If dlg Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 Try
+                                     actDialog(dlg)
+                                 Catch ex As Exception
+                                     exErr = ex
+                                 End Try
+                                 If dlg.DialogResult = DialogResult.None Then dlg.Close()
+                                 blnDone = True
+                             End Sub
+        tmr.Start()
+        actOpen()
+        tmr.Dispose()
+        If exErr IsNot Nothing Then Throw New Exception("画面: " & exErr.Message, exErr)
+        Assert.True(blnDone, GetType(T).Name & " が開かなかった")
+    End Sub
+
+    <Fact>
+    Public Sub F11は条件の商品を作業一覧へ足し二度目は新しい組だけ足す()
+        subUI実行(Sub()
+                    Dim frm = fnc画面起動()
+                    sub部門抽出(frm, "1", "1")
+                    Assert.Equal(fnc商品件数(" AND BUMON = 1").ToString, frm.lbl抽出商品.Text)
+                    sub部門抽出(frm, "1", "2")
+                    Assert.Equal(fnc商品件数(" AND BUMON BETWEEN 1 AND 2").ToString, frm.lbl抽出商品.Text)
+                    frm.Close()
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F6は前回のF11で足した分だけを一度だけ取り消す()
+        subUI実行(Sub()
+                    Dim frm = fnc画面起動()
+                    sub部門抽出(frm, "1", "1")
+                    sub部門抽出(frm, "0", "9999")
+                    frm.CntFP.cntFkey_Down_Chk(6)
+                    Assert.Equal(fnc商品件数(" AND BUMON = 1").ToString, frm.lbl抽出商品.Text)
+                    frm.CntFP.cntFkey_Down_Chk(6)
+                    Assert.Equal(fnc商品件数(" AND BUMON = 1").ToString, frm.lbl抽出商品.Text)
+                    frm.Close()
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F12は抽出商品を名称付きで一覧しShiftJISのCSVに出す()
+        subUI実行(Sub()
+                    Dim frm = fnc画面起動()
+                    Dim strFile = Path.Combine(gobjCommDB.Xml初期設定.XmlCSV_WRITE_PATH, "H0561KC.csv")
+                    Dim dtb As DataTable = Nothing
+                    File.Delete(strFile)
+                    sub部門抽出(frm, "0", "9999")
+                    subモーダル操作(Of Frm商品抽出一覧_KC.mFrm商品抽出一覧_KC)(
+                        Sub() frm.CntFP.cntFkey_Down_Chk(12),
+                        Sub(dlg)
+                            dtb = CType(dlg.dgv一覧.DataSource, DataTable)
+                            Assert.Equal(frm.lbl抽出商品.Text, dlg.dgv一覧.Rows.Count.ToString)
+                            dlg.btn出力.PerformClick()
+                        End Sub)
+
+                    'メーカー名は呼び出し元のメーカー表の名称
+                    Dim dtr = dtb.Rows(0)
+                    Assert.Equal(gdtbMaker.Rows.Find(dtr("メーカー"))("NM"), dtr("メーカー名"))
+                    Dim strLines = File.ReadAllLines(strFile, Encoding.GetEncoding("Shift_JIS"))
+                    Assert.Equal(dtb.Rows.Count + 1, strLines.Length)
+                    Assert.StartsWith("""店舗"",""店舗名"",""商品コード"",""商品名""", strLines(0))
+                    Assert.Contains("""" & dtr("メーカー名") & """", strLines(1))
+                    frm.Close()
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F17で使う項目と初期値を変えると次の起動でその値が出る()
+        subUI実行(Sub()
+                    Dim frm = fnc画面起動()
+                    Dim strFile = gstrAPL_PATH & "\INI\H0561KC_商品抽出.xml"
+                    Dim bytOld = File.ReadAllBytes(strFile)
+                    Try
+                        subモーダル操作(Of FrmH0561KC_設定)(
+                            Sub() frm.CntFP.cntFkey_Down_Chk(17),
+                            Sub(dlg)
+                                Dim row = dlg.dgv項目.Rows(12)       '項目 13 カラー
+                                Assert.Contains("カラー", row.Cells(1).Value.ToString)
+                                row.Cells(2).Value = True
+                                row.Cells(3).Value = "5"
+                                dlg.btn保存.PerformClick()
+                            End Sub)
+                        frm.Close()
+
+                        frm = fnc画面起動()
+                        Assert.True(frm.txtカラーF.Visible)
+                        Assert.Equal("5", frm.txtカラーF.Text)
+                        Assert.Equal("9999", frm.txtカラーT.Text)
+                        Assert.Equal("99999", frm.txt店舗T.Text)
+                        Assert.False(frm.txtサイズF.Visible)
+                        frm.Close()
+                    Finally
+                        File.WriteAllBytes(strFile, bytOld)
+                    End Try
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 設定で数値項目に数字以外を入れると保存しない()
+        subUI実行(Sub()
+                    Dim frm = fnc画面起動()
+                    Dim strFile = gstrAPL_PATH & "\INI\H0561KC_商品抽出.xml"
+                    Dim bytOld = File.ReadAllBytes(strFile)
+                    subモーダル操作(Of FrmH0561KC_設定)(
+                        Sub() frm.CntFP.cntFkey_Down_Chk(17),
+                        Sub(dlg)
+                            dlg.dgv項目.Rows(1).Cells(3).Value = "1A"     '項目 2 部門
+                            dlg.btn保存.PerformClick()
+                            Assert.Equal(DialogResult.None, dlg.DialogResult)
+                            Assert.NotEqual("", dlg.lblメッセージ.Text)
+                        End Sub)
+                    Assert.Equal(bytOld, File.ReadAllBytes(strFile))
+                    frm.Close()
+                End Sub)
+    End Sub
+
+End Class
