@@ -1,0 +1,111 @@
+-- H0561KC 商品抽出: プログラムが読む表とメッセージ
+-- Oracle と PostgreSQL の両方で通る素の SQL (NUMERIC / VARCHAR、日付は yyyymmdd の数値)
+
+-- 商品
+CREATE TABLE SYOHN (
+    KAISYA        NUMERIC(3)   NOT NULL,
+    TENPO         NUMERIC(5)   NOT NULL,
+    CD            NUMERIC(13)  NOT NULL,
+    NM            VARCHAR(120),
+    BUMON         NUMERIC(4),
+    SIIRE         NUMERIC(6),
+    MAKER         NUMERIC(9),
+    CLASS         NUMERIC(4),
+    REPOT         NUMERIC(4),
+    TANTO         NUMERIC(5),
+    TANABAN       NUMERIC(8),
+    SETDATE       NUMERIC(8),
+    UDATE         NUMERIC(8),
+    HINBAN        VARCHAR(20),
+    COLONO        NUMERIC(4),
+    SIZENO        NUMERIC(4),
+    ZKOSU         NUMERIC(9),
+    KISETU        NUMERIC(4),
+    COLOR         VARCHAR(60),
+    SSIZE         VARCHAR(60),
+    MENKUBN       NUMERIC(1),
+    KC_HATYU_TYPE NUMERIC(1),
+    DELDATE       NUMERIC(8)   DEFAULT 0 NOT NULL,
+    PRIMARY KEY (KAISYA, TENPO, CD)
+);
+
+-- メーカー
+CREATE TABLE MAKER (
+    KAISYA NUMERIC(3) NOT NULL,
+    CD     NUMERIC(9) NOT NULL,
+    NM     VARCHAR(120),
+    PRIMARY KEY (KAISYA, CD)
+);
+
+-- 店舗
+CREATE TABLE TENPO (
+    KAISYA NUMERIC(3) NOT NULL,
+    CD     NUMERIC(5) NOT NULL,
+    NM     VARCHAR(120),
+    PRIMARY KEY (KAISYA, CD)
+);
+
+-- 部門
+CREATE TABLE BUMON (
+    KAISYA NUMERIC(3) NOT NULL,
+    CD     NUMERIC(4) NOT NULL,
+    NM     VARCHAR(120),
+    PRIMARY KEY (KAISYA, CD)
+);
+
+-- 仕入先
+CREATE TABLE SIIRE (
+    KAISYA NUMERIC(3) NOT NULL,
+    CD     NUMERIC(6) NOT NULL,
+    NM     VARCHAR(120),
+    PRIMARY KEY (KAISYA, CD)
+);
+
+-- クラス
+CREATE TABLE CLASS (
+    KAISYA NUMERIC(3) NOT NULL,
+    CD     NUMERIC(4) NOT NULL,
+    NM     VARCHAR(120),
+    PRIMARY KEY (KAISYA, CD)
+);
+
+-- 担当者 (PASSWORD 0 = パスワードなし、LVL = 担当レベル)
+CREATE TABLE TANTO (
+    KAISYA   NUMERIC(3) NOT NULL,
+    CD       NUMERIC(5) NOT NULL,
+    NM       VARCHAR(120),
+    PASSWORD NUMERIC(8) DEFAULT 0 NOT NULL,
+    LVL      NUMERIC(2) DEFAULT 0 NOT NULL,
+    PRIMARY KEY (KAISYA, CD)
+);
+
+-- 品番
+CREATE TABLE HINBAN (
+    KAISYA NUMERIC(3)  NOT NULL,
+    MAKER  NUMERIC(9)  NOT NULL,
+    HINBAN VARCHAR(20) NOT NULL,
+    NM     VARCHAR(120),
+    PRIMARY KEY (KAISYA, MAKER, HINBAN)
+);
+
+-- その他名称 (MAIN 8 カラー, 6 サイズ, 3 季節: SUB 0 はグループ名, MAIN 999 SUB 40 商品店舗ロック)
+CREATE TABLE SNAME (
+    KAISYA NUMERIC(3)     NOT NULL,
+    MAIN   NUMERIC(4)     NOT NULL,
+    SUB    NUMERIC(9)     NOT NULL,
+    NM     VARCHAR(120),
+    VALUE1 NUMERIC(15, 3) DEFAULT 0 NOT NULL,
+    PRIMARY KEY (KAISYA, MAIN, SUB)
+);
+
+-- メッセージ
+CREATE TABLE MSG (
+    NO1 NUMERIC(4) NOT NULL,
+    NO2 NUMERIC(4) NOT NULL,
+    NM  VARCHAR(400),
+    PRIMARY KEY (NO1, NO2)
+);
+
+INSERT INTO MSG (NO1, NO2, NM) VALUES (16, 16, '開始コードが終了コードより大きいです。');
+INSERT INTO MSG (NO1, NO2, NM) VALUES (32, 0, 'パスワードが違います。');
+INSERT INTO MSG (NO1, NO2, NM) VALUES (90, 90, '画面定義ファイルが読めません。');
