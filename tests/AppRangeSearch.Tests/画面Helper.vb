@@ -23,12 +23,28 @@ Public Module 画面Helper
 
     '起動処理と同じ順で画面を表示する (Load, Shown まで)
     Public Function fnc画面起動() As ProductSearchForm
+        subINI配置()
         subオブジェクト生成()
         Dim frm As New ProductSearchForm
         frm.Show()
         subイベント処理()
         Return frm
     End Function
+
+    Private mblnINI配置 As Boolean
+
+    '画面は Application.StartupPath\INI を読む。Mono ではテストホストの起動フォルダーになるので、
+    'テスト実行の最初に出力フォルダーの INI をそこへ置き、前回の画面定義は消す (起動時に既定値で作られる)
+    Private Sub subINI配置()
+        If mblnINI配置 Then Return
+        Dim strTo As String = IO.Path.Combine(Application.StartupPath, "INI")
+        IO.Directory.CreateDirectory(strTo)
+        For Each strFile As String In IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "INI"))
+            IO.File.Copy(strFile, IO.Path.Combine(strTo, IO.Path.GetFileName(strFile)), True)
+        Next
+        IO.File.Delete(IO.Path.Combine(strTo, "H0561KC_商品抽出.xml"))
+        mblnINI配置 = True
+    End Sub
 
     '溜まったイベントを処理する
     Public Sub subイベント処理()
