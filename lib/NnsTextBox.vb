@@ -67,7 +67,7 @@ Namespace NnsTextBox
         '---------------------------------------------------------------------------
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
             MyBase.OnKeyDown(e)
-            If NnsNextFocus AndAlso e.KeyCode = Keys.Enter AndAlso Not e.Handled Then
+            If NnsNextFocus AndAlso e.KeyCode = Keys.Enter Then
                 e.SuppressKeyPress = True
                 FindForm.SelectNextControl(Me, True, True, True, True)
             End If

@@ -30,10 +30,12 @@ Namespace cntFkeyPanel
         ' 機能説明  : 上にメッセージ行、下に 4 個ずつ 3 組のキーボタンを置く
         '---------------------------------------------------------------------------
         Public Sub New()
+            Dim fnt As New Font(Font.FontFamily, 10, FontStyle.Bold)
             Dim i1 As Integer
 
             mlblMsg = New Label
             With mlblMsg
+                .Font = fnt
                 .Location = New Point(14, 4)
                 .Size = New Size(990, 24)
                 .BorderStyle = BorderStyle.Fixed3D
@@ -46,6 +48,7 @@ Namespace cntFkeyPanel
                 mbtnFkey(i1) = New Button
                 With mbtnFkey(i1)
                     .Tag = i1
+                    .Font = fnt
                     .TabStop = False
                     .Location = New Point(14 + (i1 - 1) * 80 + ((i1 - 1) \ 4) * 16, 34)
                     .Size = New Size(78, 60)

@@ -29,6 +29,7 @@ Namespace cntHaedPanel
                 With mlblHP(i1)
                     .Location = New Point(intPos(i1, 0), intPos(i1, 1))
                     .Size = New Size(intPos(i1, 2), 22)
+                    .Font = New Font(Font.FontFamily, 10)
                     .TextAlign = ContentAlignment.MiddleLeft
                 End With
                 Controls.Add(mlblHP(i1))
