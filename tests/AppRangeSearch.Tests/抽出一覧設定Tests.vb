@@ -53,10 +53,11 @@ Public Class 抽出一覧設定Tests
     Public Sub F11は条件の商品を作業一覧へ足し二度目は新しい組だけ足す()
         subUI実行(Sub()
                     Dim frm = fnc画面起動()
-                    sub部門抽出(frm, "1", "1")
-                    Assert.Equal(fnc商品件数(" AND BUMON = 1").ToString, frm.lbl抽出商品.Text)
-                    sub部門抽出(frm, "1", "2")
-                    Assert.Equal(fnc商品件数(" AND BUMON BETWEEN 1 AND 2").ToString, frm.lbl抽出商品.Text)
+                    sub部門抽出(frm, "10", "20")
+                    Assert.Equal(fnc商品件数(" AND BUMON BETWEEN 10 AND 20").ToString, frm.lbl抽出商品.Text)
+                    '二度目は部門 20 の重なりを足さず、部門 30 の分だけ増える
+                    sub部門抽出(frm, "20", "30")
+                    Assert.Equal(fnc商品件数(" AND BUMON BETWEEN 10 AND 30").ToString, frm.lbl抽出商品.Text)
                     frm.Close()
                 End Sub)
     End Sub
@@ -65,12 +66,12 @@ Public Class 抽出一覧設定Tests
     Public Sub F6は前回のF11で足した分だけを一度だけ取り消す()
         subUI実行(Sub()
                     Dim frm = fnc画面起動()
-                    sub部門抽出(frm, "1", "1")
+                    sub部門抽出(frm, "10", "10")
                     sub部門抽出(frm, "0", "9999")
                     frm.CntFP.cntFkey_Down_Chk(6)
-                    Assert.Equal(fnc商品件数(" AND BUMON = 1").ToString, frm.lbl抽出商品.Text)
+                    Assert.Equal(fnc商品件数(" AND BUMON = 10").ToString, frm.lbl抽出商品.Text)
                     frm.CntFP.cntFkey_Down_Chk(6)
-                    Assert.Equal(fnc商品件数(" AND BUMON = 1").ToString, frm.lbl抽出商品.Text)
+                    Assert.Equal(fnc商品件数(" AND BUMON = 10").ToString, frm.lbl抽出商品.Text)
                     frm.Close()
                 End Sub)
     End Sub
@@ -86,9 +87,10 @@ Public Class 抽出一覧設定Tests
                     subモーダル操作(Of Frm商品抽出一覧_KC.mFrm商品抽出一覧_KC)(
                         Sub() frm.CntFP.cntFkey_Down_Chk(12),
                         Sub(dlg)
-                            dtb = CType(dlg.dgv一覧.DataSource, DataTable)
-                            Assert.Equal(frm.lbl抽出商品.Text, dlg.dgv一覧.Rows.Count.ToString)
-                            dlg.btn出力.PerformClick()
+                            Dim dgv = CType(dlg.Controls("dgv一覧"), DataGridView)
+                            dtb = CType(dgv.DataSource, DataTable)
+                            Assert.Equal(frm.lbl抽出商品.Text, dgv.Rows.Count.ToString)
+                            CType(dlg.Controls("btn出力"), Button).PerformClick()
                         End Sub)
 
                     'メーカー名は呼び出し元のメーカー表の名称
