@@ -44,7 +44,7 @@ Namespace clsCommDB
         End Class
 
         Private Const mstr初期設定_File As String = "\INI\初期設定.xml"
-        Private mserializer As New XmlSerializer(GetType(初期設定))
+        Private Shared ReadOnly mserializer As New XmlSerializer(GetType(初期設定))
 #End Region
 
 #Region "<< メンバー >>"
