@@ -1,5 +1,8 @@
 Imports System.Threading
 
+'画面は1つずつ開く (Mono の画面処理は並行実行に耐えない)
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' テスト共通: 画面をプログラムと同じ手順 (共通オブジェクト生成 → 画面表示) で開き、UI スレッドで操作する
 ''' </summary>
