@@ -59,10 +59,10 @@ Namespace Frm商品抽出一覧_KC
             '
             'lblタイトル
             '
+            Me.lblタイトル.AutoSize = True
             Me.lblタイトル.Font = New System.Drawing.Font("MS UI Gothic", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-            Me.lblタイトル.Location = New System.Drawing.Point(12, 9)
+            Me.lblタイトル.Location = New System.Drawing.Point(12, 6)
             Me.lblタイトル.Name = "lblタイトル"
-            Me.lblタイトル.Size = New System.Drawing.Size(700, 28)
             '
             'lbl担当者
             '
@@ -150,6 +150,7 @@ Namespace Frm商品抽出一覧_KC
 
             sub一覧作成()
             dgv一覧.DataSource = mdtb一覧
+            dgv一覧.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
 
         End Sub
 

@@ -17,8 +17,9 @@ Public Class FrmH0561KC_設定
     Private mstr画面定義_File As String = "\INI\H0561KC_商品抽出.xml"
     Private Shift_JIS As Encoding = Encoding.GetEncoding("Shift_JIS")       '文字コード=Shift_JIS
     Private serializer As XmlSerializer = New XmlSerializer(GetType(ProductSearchForm.XmlData))
-    '読み込んだ画面定義 (XmlData をボックス化して保持し、フィールドを名前で読み書きする)
-    Private mobjXml画面定義 As Object
+    '読み込んだ画面定義。構造体 XmlData をボックス化したまま保持し、フィールドを名前で読み書きする
+    '(Object の変数だと VB が受け渡しのたびに複写し、SetValue が複写を書き換えてしまうので ValueType で持つ)
+    Private mobjXml画面定義 As ValueType
 
     '項目 1～21 の XmlData フィールド (subXml_to_項目Data が項目へ読み込む順)
     Private ReadOnly mstr項目Field() As String = {Nothing, _
@@ -68,10 +69,10 @@ Public Class FrmH0561KC_設定
         '
         'lblタイトル
         '
+        Me.lblタイトル.AutoSize = True
         Me.lblタイトル.Font = New System.Drawing.Font("MS UI Gothic", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblタイトル.Location = New System.Drawing.Point(12, 9)
+        Me.lblタイトル.Location = New System.Drawing.Point(12, 6)
         Me.lblタイトル.Name = "lblタイトル"
-        Me.lblタイトル.Size = New System.Drawing.Size(600, 28)
         Me.lblタイトル.Text = "画面設定"
         '
         'lbl説明

@@ -105,6 +105,25 @@ Public Class 抽出一覧設定Tests
     End Sub
 
     <Fact>
+    Public Sub F12の一覧画面は使い回しても開くたびに今の抽出で作り直す()
+        subUI実行(Sub()
+                    Dim frm = fnc画面起動()
+                    Dim fnc一覧行数 = Function() As Integer
+                                      Dim intRows As Integer
+                                      subモーダル操作(Of Frm商品抽出一覧_KC.mFrm商品抽出一覧_KC)(
+                                          Sub() frm.CntFP.cntFkey_Down_Chk(12),
+                                          Sub(dlg) intRows = CType(dlg.Controls("dgv一覧"), DataGridView).Rows.Count)
+                                      Return intRows
+                                  End Function
+                    sub部門抽出(frm, "10", "10")
+                    Assert.Equal(fnc商品件数(" AND BUMON = 10"), fnc一覧行数())
+                    sub部門抽出(frm, "30", "30")
+                    Assert.Equal(fnc商品件数(" AND BUMON IN (10, 30)"), fnc一覧行数())
+                    frm.Close()
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub F17で使う項目と初期値を変えると次の起動でその値が出る()
         subUI実行(Sub()
                     Dim frm = fnc画面起動()
@@ -121,6 +140,13 @@ Public Class 抽出一覧設定Tests
                                 dlg.btn保存.PerformClick()
                             End Sub)
                         frm.Close()
+
+                        '書き換わるのはカラーの行の Flag と InitFrom の列だけ (幅はそのまま)
+                        Dim sjis = Encoding.GetEncoding("Shift_JIS")
+                        Dim strOld = sjis.GetString(bytOld).Split(vbLf), strNew = File.ReadAllText(strFile, sjis).Split(vbLf)
+                        Dim intカラー = Array.FindIndex(strOld, Function(l) l.Contains("<Xmlカラー>"))
+                        strOld(intカラー) = strOld(intカラー).Replace(",0000,013,", ",0001,013,").Replace(",0000000000000,000000000009999,", ",0000000000005,000000000009999,")
+                        Assert.Equal(strOld, strNew)
 
                         frm = fnc画面起動()
                         Assert.True(frm.txtカラーF.Visible)
