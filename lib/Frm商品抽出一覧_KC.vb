@@ -1,6 +1,7 @@
 Option Explicit On
 
 Imports System.IO
+Imports System.Linq
 Imports System.Text
 Imports Oracle.DataAccess.Client
 
@@ -174,20 +175,10 @@ Namespace Frm商品抽出一覧_KC
         Private Sub btn出力_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn出力.Click
             Dim strFile As String = Path.Combine(mobjCommDB.Xml初期設定.XmlCSV_WRITE_PATH, 項目定義_File & ".csv")
             Dim stmCSV As New StreamWriter(strFile, False, Shift_JIS)
-            Dim strValue() As String
-            Dim intCol As Integer
 
-            ReDim strValue(mdtb一覧.Columns.Count - 1)
-            For intCol = 0 To mdtb一覧.Columns.Count - 1
-                strValue(intCol) = fncCSV項目(mdtb一覧.Columns(intCol).ColumnName)
-            Next
-            stmCSV.WriteLine(Join(strValue, ","))
-
+            stmCSV.WriteLine(fncCSV行(mdtb一覧.Columns.Cast(Of DataColumn)().Select(Function(col) col.ColumnName).ToArray()))
             For Each dtr As DataRow In mdtb一覧.Rows
-                For intCol = 0 To mdtb一覧.Columns.Count - 1
-                    strValue(intCol) = fncCSV項目(dtr(intCol).ToString)
-                Next
-                stmCSV.WriteLine(Join(strValue, ","))
+                stmCSV.WriteLine(fncCSV行(dtr.ItemArray))
             Next
             stmCSV.Close()
 
@@ -270,12 +261,12 @@ Namespace Frm商品抽出一覧_KC
         End Function
 
         '---------------------------------------------------------------------------
-        ' 機能      : CSV 項目編集
+        ' 機能      : CSV 行編集
         '
-        ' 返り値    : 値を "" で囲んだ文字列 (値の中の " は二重にする)
+        ' 返り値    : 各値を "" で囲み (値の中の " は二重にする)、カンマでつないだ 1 行
         '---------------------------------------------------------------------------
-        Private Function fncCSV項目(ByVal strValue As String) As String
-            Return """" & Replace(strValue, """", """""") & """"
+        Private Function fncCSV行(ByVal objValue() As Object) As String
+            Return Join(Array.ConvertAll(objValue, Function(obj) """" & Replace(obj.ToString, """", """""") & """"), ",")
         End Function
 #End Region
 

@@ -25,21 +25,22 @@ Public Class 抽出一覧設定Tests
         frm.CntFP.cntFkey_Down_Chk(11)
     End Sub
 
-    'モーダル画面 T を開く操作をし、開いたらタイマーから actDialog を実行して閉じる
-    Private Sub subモーダル操作(Of T As Form)(ByVal actOpen As Action, ByVal actDialog As Action(Of T))
+    'モーダル画面を開く操作をし、fncDialog の画面が出たらタイマーから actDialog を実行して閉じる
+    '(Mono は一度閉じた画面を再表示しても OpenForms に戻さないので、使い回す画面はその変数で探す)
+    Private Sub subモーダル操作(Of T As Form)(ByVal actOpen As Action, ByVal fncDialog As Func(Of T), ByVal actDialog As Action(Of T))
         Dim exErr As Exception = Nothing
         Dim blnDone As Boolean = False
         Dim tmr As New Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
-                                 Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                                 If dlg Is Nothing Then Exit Sub
+                                 Dim dlg As T = fncDialog()
+                                 If dlg Is Nothing OrElse dlg.Visible = False Then Exit Sub
                                  tmr.Stop()
                                  Try
                                      actDialog(dlg)
                                  Catch ex As Exception
                                      exErr = ex
                                  End Try
-                                 If dlg.DialogResult = DialogResult.None Then dlg.Close()
+                                 dlg.Close()
                                  blnDone = True
                              End Sub
         tmr.Start()
@@ -48,6 +49,10 @@ Public Class 抽出一覧設定Tests
         If exErr IsNot Nothing Then Throw New Exception("画面: " & exErr.Message, exErr)
         Assert.True(blnDone, GetType(T).Name & " が開かなかった")
     End Sub
+
+    Private Function fnc設定画面() As FrmH0561KC_設定
+        Return Application.OpenForms.OfType(Of FrmH0561KC_設定)().FirstOrDefault()
+    End Function
 
     <Fact>
     Public Sub F11は条件の商品を作業一覧へ足し二度目は新しい組だけ足す()
@@ -85,7 +90,7 @@ Public Class 抽出一覧設定Tests
                     File.Delete(strFile)
                     sub部門抽出(frm, "0", "9999")
                     subモーダル操作(Of Frm商品抽出一覧_KC.mFrm商品抽出一覧_KC)(
-                        Sub() frm.CntFP.cntFkey_Down_Chk(12),
+                        Sub() frm.CntFP.cntFkey_Down_Chk(12), Function() gFrm商品抽出一覧,
                         Sub(dlg)
                             Dim dgv = CType(dlg.Controls("dgv一覧"), DataGridView)
                             dtb = CType(dgv.DataSource, DataTable)
@@ -111,7 +116,7 @@ Public Class 抽出一覧設定Tests
                     Dim fnc一覧行数 = Function() As Integer
                                       Dim intRows As Integer
                                       subモーダル操作(Of Frm商品抽出一覧_KC.mFrm商品抽出一覧_KC)(
-                                          Sub() frm.CntFP.cntFkey_Down_Chk(12),
+                                          Sub() frm.CntFP.cntFkey_Down_Chk(12), Function() gFrm商品抽出一覧,
                                           Sub(dlg) intRows = CType(dlg.Controls("dgv一覧"), DataGridView).Rows.Count)
                                       Return intRows
                                   End Function
@@ -131,7 +136,7 @@ Public Class 抽出一覧設定Tests
                     Dim bytOld = File.ReadAllBytes(strFile)
                     Try
                         subモーダル操作(Of FrmH0561KC_設定)(
-                            Sub() frm.CntFP.cntFkey_Down_Chk(17),
+                            Sub() frm.CntFP.cntFkey_Down_Chk(17), AddressOf fnc設定画面,
                             Sub(dlg)
                                 Dim row = dlg.dgv項目.Rows(12)       '項目 13 カラー
                                 Assert.Contains("カラー", row.Cells(1).Value.ToString)
@@ -168,7 +173,7 @@ Public Class 抽出一覧設定Tests
                     Dim strFile = gstrAPL_PATH & "\INI\H0561KC_商品抽出.xml"
                     Dim bytOld = File.ReadAllBytes(strFile)
                     subモーダル操作(Of FrmH0561KC_設定)(
-                        Sub() frm.CntFP.cntFkey_Down_Chk(17),
+                        Sub() frm.CntFP.cntFkey_Down_Chk(17), AddressOf fnc設定画面,
                         Sub(dlg)
                             dlg.dgv項目.Rows(1).Cells(3).Value = "1A"     '項目 2 部門
                             dlg.btn保存.PerformClick()
