@@ -1,14 +1,15 @@
-Imports Oracle.DataAccess.Client
-
 Namespace clsBUMON
-    'マスタ (骨組み)
-    Public Class mclsBUMON
-        Public mcnnMate As OracleConnection
-        Public mobjcommDB As clsCommDB.mclsCommDB
-        Public mintKAISYA As Integer
 
-        Public Function fncSQL_DataTable_Index_Get(ByVal dtb As DataTable) As Boolean
-            Return False
-        End Function
+    ''' <summary>
+    ''' 部門マスタ (BUMON: 会社 CD NM)
+    ''' </summary>
+    Public Class mclsBUMON
+        Inherits clsMASTER.mclsCDNM
+
+        Public Sub New()
+            MyBase.New("BUMON")
+        End Sub
+
     End Class
+
 End Namespace

@@ -1,14 +1,15 @@
-Imports Oracle.DataAccess.Client
-
 Namespace clsCLASS
-    'マスタ (骨組み)
-    Public Class mclsCLASS
-        Public mcnnMate As OracleConnection
-        Public mobjcommDB As clsCommDB.mclsCommDB
-        Public mintKAISYA As Integer
 
-        Public Function fncSQL_DataTable_Index_Get(ByVal dtb As DataTable) As Boolean
-            Return False
-        End Function
+    ''' <summary>
+    ''' クラスマスタ (CLASS: 会社 CD NM)
+    ''' </summary>
+    Public Class mclsCLASS
+        Inherits clsMASTER.mclsCDNM
+
+        Public Sub New()
+            MyBase.New("CLASS")
+        End Sub
+
     End Class
+
 End Namespace

@@ -1,14 +1,15 @@
-Imports Oracle.DataAccess.Client
-
 Namespace clsMAKER
-    'マスタ (骨組み)
-    Public Class mclsMAKER
-        Public mcnnMate As OracleConnection
-        Public mobjcommDB As clsCommDB.mclsCommDB
-        Public mintKAISYA As Integer
 
-        Public Function fncSQL_DataTable_Index_Get(ByVal dtb As DataTable) As Boolean
-            Return False
-        End Function
+    ''' <summary>
+    ''' メーカーマスタ (MAKER: 会社 CD NM)
+    ''' </summary>
+    Public Class mclsMAKER
+        Inherits clsMASTER.mclsCDNM
+
+        Public Sub New()
+            MyBase.New("MAKER")
+        End Sub
+
     End Class
+
 End Namespace

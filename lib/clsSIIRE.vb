@@ -1,14 +1,15 @@
-Imports Oracle.DataAccess.Client
-
 Namespace clsSIIRE
-    'マスタ (骨組み)
-    Public Class mclsSIIRE
-        Public mcnnMate As OracleConnection
-        Public mobjcommDB As clsCommDB.mclsCommDB
-        Public mintKAISYA As Integer
 
-        Public Function fncSQL_DataTable_Index_Get(ByVal dtb As DataTable) As Boolean
-            Return False
-        End Function
+    ''' <summary>
+    ''' 仕入先マスタ (SIIRE: 会社 CD NM)
+    ''' </summary>
+    Public Class mclsSIIRE
+        Inherits clsMASTER.mclsCDNM
+
+        Public Sub New()
+            MyBase.New("SIIRE")
+        End Sub
+
     End Class
+
 End Namespace

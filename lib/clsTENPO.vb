@@ -1,14 +1,15 @@
-Imports Oracle.DataAccess.Client
-
 Namespace clsTENPO
-    'マスタ (骨組み)
-    Public Class mclsTENPO
-        Public mcnnMate As OracleConnection
-        Public mobjcommDB As clsCommDB.mclsCommDB
-        Public mintKAISYA As Integer
 
-        Public Function fncSQL_DataTable_Index_Get(ByVal dtb As DataTable) As Boolean
-            Return False
-        End Function
+    ''' <summary>
+    ''' 店舗マスタ (TENPO: 会社 CD NM)
+    ''' </summary>
+    Public Class mclsTENPO
+        Inherits clsMASTER.mclsCDNM
+
+        Public Sub New()
+            MyBase.New("TENPO")
+        End Sub
+
     End Class
+
 End Namespace
