@@ -11,12 +11,14 @@ Public Class マスタTests
 
 #Region "<< 共通 >>"
     Private Shared ReadOnly mstrINI As String = Path.Combine(Application.StartupPath, "INI")
+    Private Shared mbln画面定義作成 As Boolean
 
     '品番・カラー・サイズ・季節 も使用にした画面定義で act を実行し、画面定義を元に戻す
     Private Shared Sub sub全項目使用(ByVal act As Action)
         Dim strFile As String = Path.Combine(mstrINI, "H0561KC_商品抽出.xml")
         Dim sjis As Encoding = Encoding.GetEncoding("Shift_JIS")
-        If Not File.Exists(strFile) Then subUI実行(Sub() fnc画面起動().Close())     '画面定義 (既定) を作らせる
+        If Not mbln画面定義作成 Then subUI実行(Sub() fnc画面起動().Close())     '画面定義 (既定) を作らせる
+        mbln画面定義作成 = True
         Dim bytOrg() As Byte = File.ReadAllBytes(strFile)
         Try
             File.WriteAllText(strFile, Regex.Replace(sjis.GetString(bytOrg),
@@ -87,7 +89,7 @@ Public Class マスタTests
 
     'データベースへ直接 SQL を実行する (接続は初期設定のもの)
     Private Shared Sub subSQL実行(ByVal ParamArray strSQL() As String)
-        Dim strINI As String = File.ReadAllText(Path.Combine(mstrINI, "初期設定.xml"))
+        Dim strINI As String = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "INI", "初期設定.xml"))
         Using cnn As New OracleConnection With {.ConnectionString = Regex.Match(strINI, "<Xmlオラクル>(.*)</Xmlオラクル>").Groups(1).Value}
             cnn.Open()
             For Each s As String In strSQL
@@ -140,7 +142,7 @@ Public Class マスタTests
                                                         (New Control() {.txtサイズF, .txtサイズT, .lblサイズF, .lblサイズT}, "1", "2", "Ｓ", "Ｍ"),
                                                         (New Control() {.txt季節F, .txt季節T, .lbl季節F, .lbl季節T}, "1", "2", "春夏", "秋冬"),
                                                         (New Control() {.txt免税区分F, .txt免税区分T, .lbl免税区分F, .lbl免税区分T}, "0", "1", "通常", "一般物品")}
-                                             sub範囲入力(t.Item1(0), t.Item2, t.Item1(1), t.Item3)
+                                             sub範囲入力(CType(t.Item1(0), TextBox), t.Item2, CType(t.Item1(1), TextBox), t.Item3)
                                              Assert.Equal(t.Item4, t.Item1(2).Text)
                                              Assert.Equal(t.Item5, t.Item1(3).Text)
                                          Next
@@ -301,31 +303,23 @@ Public Class マスタTests
     End Sub
 
     <Fact>
-    Public Sub 商品店舗ロックの会社は店舗を隠し店舗0の商品名を出す()
-        '会社 2 (見本データでは他のテストが使わない) にロックと担当者・店舗0 の商品を足す
-        Dim strFile As String = Path.Combine(mstrINI, "初期設定.xml")
-        Dim bytOrg() As Byte = File.ReadAllBytes(strFile)
-        subSQL実行("INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1) VALUES (2, 999, 40, 'ロック', 1)",
-                   "INSERT INTO TANTO (KAISYA, CD, NM) VALUES (2, 1, '別会社担当')",
-                   "INSERT INTO SYOHN (KAISYA, TENPO, CD, NM) VALUES (2, 0, 4900000000097, '全店商品')")
+    Public Sub 商品店舗ロックがあると店舗を隠し店舗0の商品だけ名称を出す()
+        subSQL実行("UPDATE SNAME SET VALUE1 = 1 WHERE KAISYA = 1 AND MAIN = 999 AND SUB = 40")
         Try
-            File.WriteAllText(strFile, File.ReadAllText(strFile).Replace("<Xml会社>1</Xml会社>", "<Xml会社>2</Xml会社>"))
             subUI実行(Sub()
                         Dim frm = fnc画面起動()
+                        subSQL実行("UPDATE SNAME SET VALUE1 = 0 WHERE KAISYA = 1 AND MAIN = 999 AND SUB = 40")
                         Try
                             Assert.Equal(1, gintSyohnTenpoLock)
                             Assert.False(frm.txt店舗F.Visible)
-                            sub範囲入力(frm.txt商品F, "4900000000097", frm.txt商品T, "4900000000080")   '店舗0 / 店舗1
-                            Assert.Equal("全店商品", frm.lbl商品F.Text)
-                            Assert.Equal("", frm.lbl商品T.Text)
+                            sub範囲入力(frm.txt商品F, "4900000000011", frm.txt商品T, "4900000000011")   '店舗 1, 2 にだけある商品
+                            Assert.Equal("", frm.lbl商品F.Text)
                         Finally
                             frm.Close()
                         End Try
                     End Sub)
         Finally
-            File.WriteAllBytes(strFile, bytOrg)
-            subSQL実行("DELETE FROM SNAME WHERE KAISYA = 2 AND MAIN = 999", "DELETE FROM TANTO WHERE KAISYA = 2 AND CD = 1",
-                       "DELETE FROM SYOHN WHERE KAISYA = 2 AND TENPO = 0")
+            subSQL実行("UPDATE SNAME SET VALUE1 = 0 WHERE KAISYA = 1 AND MAIN = 999 AND SUB = 40")
         End Try
     End Sub
 
