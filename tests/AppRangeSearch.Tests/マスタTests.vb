@@ -17,7 +17,7 @@ Public Class マスタTests
     Private Shared Sub sub全項目使用(ByVal act As Action)
         Dim strFile As String = Path.Combine(mstrINI, "H0561KC_商品抽出.xml")
         Dim sjis As Encoding = Encoding.GetEncoding("Shift_JIS")
-        If Not mbln画面定義作成 Then subUI実行(Sub() fnc画面起動().Close())     '画面定義 (既定) を作らせる
+        If Not mbln画面定義作成 OrElse Not File.Exists(strFile) Then subUI実行(Sub() fnc画面起動().Close())     '画面定義 (既定) を作らせる
         mbln画面定義作成 = True
         Dim bytOrg() As Byte = File.ReadAllBytes(strFile)
         Try
@@ -186,6 +186,7 @@ Public Class マスタTests
                         Assert.Equal(gobjCommDB.mstrMsg_1, frm.CntFP.mcntFPstrMsg)
                         Assert.NotEqual("", frm.CntFP.mcntFPstrMsg)
                     Finally
+                        frm.txt部門F.Text = "10"                     '閉じる時の To のチェックを通す
                         frm.Close()
                     End Try
                 End Sub)
