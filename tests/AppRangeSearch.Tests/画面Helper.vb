@@ -37,15 +37,15 @@ Public Module 画面Helper
     Private mblnINI配置 As Boolean
 
     '画面は Application.StartupPath\INI を読む。Mono ではテストホストの起動フォルダーになるので、
-    'テスト実行の最初に出力フォルダーの INI をそこへ置き、前回の画面定義は消す (起動時に既定値で作られる)
+    '起動のたびに出力フォルダーの設定ファイルをそこへ置く (前のテストの F1 が書いた担当者等を残さない)。
+    '画面定義はテスト実行の最初に消す (起動時に既定値で作られ、F17 の変更は次の起動まで残る)
     Private Sub subINI配置()
-        If mblnINI配置 Then Return
         Dim strTo As String = IO.Path.Combine(Application.StartupPath, "INI")
         IO.Directory.CreateDirectory(strTo)
         For Each strFile As String In IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "INI"))
             IO.File.Copy(strFile, IO.Path.Combine(strTo, IO.Path.GetFileName(strFile)), True)
         Next
-        IO.File.Delete(IO.Path.Combine(strTo, "H0561KC_商品抽出.xml"))
+        If Not mblnINI配置 Then IO.File.Delete(IO.Path.Combine(strTo, "H0561KC_商品抽出.xml"))
         mblnINI配置 = True
     End Sub
 
