@@ -51,11 +51,11 @@ Namespace frmMASTER_GET
             Me.Text = "マスタ検索"
             Me.ClientSize = New Size(420, 450)
             Me.FormBorderStyle = FormBorderStyle.FixedDialog
-            Me.StartPosition = FormStartPosition.CenterParent
+            Me.StartPosition = FormStartPosition.CenterScreen
             Me.MaximizeBox = False
             Me.MinimizeBox = False
             Me.ShowInTaskbar = False
-            Me.Font = New Font("MS UI Gothic", 11)
+            Me.Font = New Font(Me.Font.FontFamily, 11)
 
             For Each lbl As Label In New Label() {lblCond2, lblCond1}
                 lbl.Dock = DockStyle.Top
