@@ -20,6 +20,7 @@ Namespace FrmMCalendar
             Me.StartPosition = FormStartPosition.Manual
             Me.FormBorderStyle = FormBorderStyle.FixedToolWindow
             Me.ShowInTaskbar = False
+            Me.Font = New Font("MS UI Gothic", 11.25!, FontStyle.Regular, GraphicsUnit.Point, CType(128, Byte))
             mclMCalender1.MaxSelectionCount = 1
             mclMCalender1.Location = New Point(0, 0)
             Me.Controls.Add(mclMCalender1)

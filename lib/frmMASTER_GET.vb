@@ -36,12 +36,12 @@ Namespace frmMASTER_GET
 #End Region
 
 #Region "<< 画面部品 >>"
-        Friend WithEvents lblCond1 As New Label
-        Friend WithEvents lblCond2 As New Label
-        Friend WithEvents lvwList As New ListView
-        Friend WithEvents pnlButton As New Panel
-        Friend WithEvents btnOK As New Button
-        Friend WithEvents btnCancel As New Button
+        Private lblCond1 As New Label
+        Private lblCond2 As New Label
+        Private WithEvents lvwList As New ListView
+        Private pnlButton As New Panel
+        Private WithEvents btnOK As New Button
+        Private btnCancel As New Button
 #End Region
 
         '---------------------------------------------------------------------------
@@ -55,12 +55,13 @@ Namespace frmMASTER_GET
             Me.MaximizeBox = False
             Me.MinimizeBox = False
             Me.ShowInTaskbar = False
-            Me.Font = New Font(Me.Font.FontFamily, 11)
+            Me.Font = New Font("MS UI Gothic", 11.25!, FontStyle.Regular, GraphicsUnit.Point, CType(128, Byte))
 
-            For Each lbl As Label In New Label() {lblCond2, lblCond1}
+            For Each lbl As Label In New Label() {lblCond1, lblCond2}
                 lbl.Dock = DockStyle.Top
                 lbl.Height = 25
                 lbl.TextAlign = ContentAlignment.MiddleLeft
+                lbl.Padding = New Padding(6, 0, 0, 0)
                 lbl.ForeColor = Color.Blue
                 lbl.Visible = False
             Next
@@ -75,16 +76,16 @@ Namespace frmMASTER_GET
             lvwList.Columns.Add("名称", 250)
 
             btnOK.Text = "OK"
-            btnOK.SetBounds(200, 8, 100, 30)
+            btnOK.SetBounds(200, 6, 100, 36)
             btnCancel.Text = "キャンセル"
-            btnCancel.SetBounds(308, 8, 100, 30)
+            btnCancel.SetBounds(308, 6, 100, 36)
             btnCancel.DialogResult = DialogResult.Cancel
             pnlButton.Dock = DockStyle.Bottom
-            pnlButton.Height = 46
+            pnlButton.Height = 48
             pnlButton.Controls.Add(btnOK)
             pnlButton.Controls.Add(btnCancel)
 
-            '追加の逆順にドッキングされる (一覧が残りを埋める)
+            '後から追加したものから外側にドッキングする (一覧が残りを埋める)
             Me.Controls.Add(lvwList)
             Me.Controls.Add(lblCond2)
             Me.Controls.Add(lblCond1)
@@ -146,9 +147,6 @@ Namespace frmMASTER_GET
                 Case 9 : strTable = "MAKER" : Me.Text = "メーカー検索"
                 Case 23 : strTable = "CLASS" : Me.Text = "クラス検索"
                 Case 14 : strTable = "TANTO" : Me.Text = "担当者検索"
-            End Select
-
-            Select Case mintInMaster
                 Case 30
                     Me.Text = "品番検索"
                     cmd.CommandText = "SELECT HINBAN AS CD, NM FROM HINBAN" &
@@ -160,10 +158,10 @@ Namespace frmMASTER_GET
                     cmd.CommandText = "SELECT SUB AS CD, NM FROM SNAME" &
                                       " WHERE KAISYA = :KAISYA AND MAIN = :MAIN ORDER BY SUB"
                     cmd.Parameters.Add(New OracleParameter("MAIN", mintInMasterSub))
-                Case Else
-                    cmd.CommandText = "SELECT CD, NM FROM " & strTable &
-                                      " WHERE KAISYA = :KAISYA ORDER BY CD"
             End Select
+            If strTable IsNot Nothing Then
+                cmd.CommandText = "SELECT CD, NM FROM " & strTable & " WHERE KAISYA = :KAISYA ORDER BY CD"
+            End If
 
             lvwList.BeginUpdate()
             lvwList.Items.Clear()

@@ -144,6 +144,8 @@ Public Class マスタ検索Tests
                     Assert.Equal({"1 山田　太郎", "2 佐藤　花子"}, str一覧)
                     Assert.Equal("2", frm.CntHP.mcntHP_NAME(8))
                     Assert.Equal("佐藤　花子", frm.CntHP.mcntHP_NAME(9))
+                    '終了時に保存される担当者を戻す (次のテストの起動でパスワードを聞かない)
+                    glngIni担当者 = 1
                     frm.Close()
                 End Sub)
     End Sub
