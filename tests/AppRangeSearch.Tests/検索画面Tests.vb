@@ -72,8 +72,6 @@ Public Module 検索画面操作
 
 End Module
 
-'画面の共通オブジェクトを使うので、検索・カレンダーのテストは順に実行する
-<Collection("検索画面")>
 Public Class マスタ検索Tests
 
     <Fact>
@@ -231,7 +229,6 @@ Public Class マスタ検索Tests
 
 End Class
 
-<Collection("検索画面")>
 Public Class カレンダーTests
 
     <Fact>
