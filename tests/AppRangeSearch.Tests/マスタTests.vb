@@ -264,7 +264,6 @@ Public Class マスタTests
                         Assert.Equal(1L, glngIni担当者)
                     Finally
                         tmr.Stop()
-                        glngIni担当者 = 1
                         frm.Close()
                     End Try
                 End Sub)
@@ -282,7 +281,7 @@ Public Class マスタTests
                                                  ElseIf TypeOf f Is frmMASTER_GET.mfrmMASTER_GET Then
                                                      sub検索選択(f, If(lst画面.Count = 1, "2", "0"))
                                                  Else
-                                                     strMsg = gobjCommDB.mstrMsg_1      'MsgBox
+                                                     strMsg = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)   'MsgBox の文
                                                      f.Close()
                                                  End If
                                              End Sub)
@@ -304,7 +303,7 @@ Public Class マスタTests
     End Sub
 
     <Fact>
-    Public Sub 商品店舗ロックがあると店舗を隠し店舗0の商品だけ名称を出す()
+    Public Sub 商品店舗ロックがあると店舗を隠し店舗ごとの商品は名称を出さない()
         subSQL実行("UPDATE SNAME SET VALUE1 = 1 WHERE KAISYA = 1 AND MAIN = 999 AND SUB = 40")
         Try
             subUI実行(Sub()
