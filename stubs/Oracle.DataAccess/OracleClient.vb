@@ -71,9 +71,6 @@ Namespace Oracle.DataAccess.Client
         Public Property ParameterName As String
         Public Property Value As Object
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal strName As String, ByVal objValue As Object)
             ParameterName = strName
             Value = objValue
@@ -376,27 +373,6 @@ Namespace Oracle.DataAccess.Client
         End Function
         Public Overrides Function GetChars(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer() As Char, ByVal bufferOffset As Integer, ByVal length As Integer) As Long
             Return mdtr.GetChars(ordinal, dataOffset, buffer, bufferOffset, length)
-        End Function
-    End Class
-#End Region
-
-#Region "<< データアダプター >>"
-    Public Class OracleDataAdapter
-        Public Property SelectCommand As OracleCommand
-
-        Public Sub New(ByVal cmd As OracleCommand)
-            SelectCommand = cmd
-        End Sub
-
-        Public Sub New(ByVal strSQL As String, ByVal cnn As OracleConnection)
-            SelectCommand = New OracleCommand(strSQL, cnn)
-        End Sub
-
-        '結果の行を dt に加え、加えた行数を返す
-        Public Function Fill(ByVal dt As DataTable) As Integer
-            Dim intCount As Integer = dt.Rows.Count
-            dt.Load(SelectCommand.ExecuteReader())
-            Return dt.Rows.Count - intCount
         End Function
     End Class
 #End Region
