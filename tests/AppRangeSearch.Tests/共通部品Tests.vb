@@ -64,6 +64,18 @@ Public Class 共通部品Tests
                     Assert.Null(fnc入力(frm, frm.txt店舗F, "2"))
                     Assert.False(frm.txt店舗F.NnsErrValue)
                     Assert.Equal("駅前店", frm.lbl店舗F.Text)
+                    ' 名称が画面に描かれる (行の高いフォントではラベルに入らず、Mono は何も描かない)
+                    Using bmp As New Drawing.Bitmap(frm.lbl店舗F.Width, frm.lbl店舗F.Height)
+                        frm.lbl店舗F.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
+                        Dim int青 As Integer = 0
+                        For x As Integer = 0 To bmp.Width - 1
+                            For y As Integer = 0 To bmp.Height - 1
+                                Dim c As Drawing.Color = bmp.GetPixel(x, y)
+                                If c.B > 128 AndAlso c.R < 100 AndAlso c.G < 100 Then int青 += 1
+                            Next
+                        Next
+                        Assert.True(int青 > 20, "名称の青い点: " & int青)
+                    End Using
                     Assert.Equal("2", frm.txt店舗T.Text)
                     Assert.Equal("駅前店", frm.lbl店舗T.Text)
                     Assert.True(frm.txt店舗T.Focused)
