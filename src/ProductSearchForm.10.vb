@@ -714,10 +714,9 @@ Partial Public Class ProductSearchForm
 
 #Region "txt品番F_LostFocus"
     Private Sub txt品番F_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt品番F.LostFocus
-        ' Both maker codes are read before the cancel check, so both maker boxes must hold integer
-        ' text whenever this box loses focus, even on the cancel path.
-        Dim intMakerF As Integer = CInt(txtメーカF.Text)
-        Dim intMakerT As Integer = CInt(txtメーカT.Text)
+        ' Both maker codes are read before the cancel check; Val reads a blank maker box as 0.
+        Dim intMakerF As Integer = CInt(Val(txtメーカF.Text))
+        Dim intMakerT As Integer = CInt(Val(txtメーカT.Text))
 
 #If DEBUG Then
         Debug.Print(Now() & Space(1) & "txt品番F_LostFocus:" & gblnChk_Cancel)

@@ -9,8 +9,8 @@ Partial Public Class ProductSearchForm
         Dim lngMakerT As Integer
 
         '-- From-To時の入力チェックの負荷軽減用 20150312
-        lngMakerF = CInt(txtメーカF.Text)
-        lngMakerT = CInt(txtメーカT.Text)
+        lngMakerF = CInt(Val(txtメーカF.Text))
+        lngMakerT = CInt(Val(txtメーカT.Text))
 
         ' Debug.Print is compiled only into builds that define DEBUG.
         Debug.Print(Now & Space(1) & "txt品番T_LostFocus:" & gblnChk_Cancel)
@@ -136,10 +136,9 @@ Partial Public Class ProductSearchForm
         Dim lngMakerT As Integer
 
         '-- 負荷軽減用 20150312
-        lngMakerF = CInt(txtメーカF.Text)
-        ' The same CInt rule as in 品番To's LostFocus applies. Both maker boxes must parse as
-        ' integers, or the drop-down raises an exception before the list is filled.
-        lngMakerT = CInt(txtメーカT.Text)
+        lngMakerF = CInt(Val(txtメーカF.Text))
+        ' As in 品番To's LostFocus, Val reads a blank maker box as 0.
+        lngMakerT = CInt(Val(txtメーカT.Text))
 
         Debug.Print(Now & Space(1) & "cbo品番F_DropDown:")
         ' The 品番 list is filled only when both makers are equal. Different makers leave it empty.
@@ -185,8 +184,8 @@ Partial Public Class ProductSearchForm
         Dim lngMakerT As Integer
 
         '-- 負荷軽減用
-        lngMakerF = CInt(txtメーカF.Text)
-        lngMakerT = CInt(txtメーカT.Text)
+        lngMakerF = CInt(Val(txtメーカF.Text))
+        lngMakerT = CInt(Val(txtメーカT.Text))
 
         Debug.Print(Now & Space(1) & "cbo品番T_DropDown:")
 

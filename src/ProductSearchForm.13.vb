@@ -125,11 +125,11 @@ Partial Public Class ProductSearchForm
                     .Top = gudt項目Data(10).mintPosY + 21
                     .Left = gudt項目Data(10).mintPosX + 245
 
-                    ' AndAlso stops the chain as soon as a test fails, so CInt and CDate only run
+                    ' AndAlso stops the chain as soon as a test fails, so CLng and CDate only run
                     ' on text that is numeric and forms a real date. Slashes are stripped and the
                     ' eight digits reformatted, so yyyymmdd and yyyy/mm/dd are both accepted.
-                    If IsNumeric(Replace(txt登録日付F.Text, "/", "")) AndAlso IsDate(Format(CInt(Replace((txt登録日付F.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CInt(Replace((txt登録日付F.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CInt(Replace((txt登録日付F.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
-                        .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt登録日付F.Text, "/", "")), "0000/00/00"))
+                    If IsNumeric(Replace(txt登録日付F.Text, "/", "")) AndAlso IsDate(Format(CLng(Replace((txt登録日付F.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CLng(Replace((txt登録日付F.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CLng(Replace((txt登録日付F.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
+                        .mclMCalender1.SelectionEnd = CDate(Format(CLng(Replace(txt登録日付F.Text, "/", "")), "0000/00/00"))
                     Else
                         ' Empty, non-date or out-of-range text opens the calendar on
                         ' gintSTART_Date instead.
@@ -143,8 +143,8 @@ Partial Public Class ProductSearchForm
                     .Top = gudt項目Data(10).mintPosY + 21
                     .Left = gudt項目Data(10).mintPosX + 413
 
-                    If IsNumeric(Replace(txt登録日付T.Text, "/", "")) AndAlso IsDate(Format(CInt(Replace((txt登録日付T.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CInt(Replace((txt登録日付T.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CInt(Replace((txt登録日付T.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
-                        .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt登録日付T.Text, "/", "")), "0000/00/00"))
+                    If IsNumeric(Replace(txt登録日付T.Text, "/", "")) AndAlso IsDate(Format(CLng(Replace((txt登録日付T.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CLng(Replace((txt登録日付T.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CLng(Replace((txt登録日付T.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
+                        .mclMCalender1.SelectionEnd = CDate(Format(CLng(Replace(txt登録日付T.Text, "/", "")), "0000/00/00"))
                     Else
                         .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
                     End If
@@ -156,8 +156,8 @@ Partial Public Class ProductSearchForm
                     .Top = gudt項目Data(11).mintPosY + 21
                     .Left = gudt項目Data(11).mintPosX + 245
 
-                    If IsNumeric(Replace(txt最終売上F.Text, "/", "")) AndAlso IsDate(Format(CInt(Replace((txt最終売上F.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CInt(Replace((txt最終売上F.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CInt(Replace((txt最終売上F.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
-                        .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt最終売上F.Text, "/", "")), "0000/00/00"))
+                    If IsNumeric(Replace(txt最終売上F.Text, "/", "")) AndAlso IsDate(Format(CLng(Replace((txt最終売上F.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CLng(Replace((txt最終売上F.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CLng(Replace((txt最終売上F.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
+                        .mclMCalender1.SelectionEnd = CDate(Format(CLng(Replace(txt最終売上F.Text, "/", "")), "0000/00/00"))
                     Else
                         .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
                     End If
@@ -169,8 +169,8 @@ Partial Public Class ProductSearchForm
                     .Top = gudt項目Data(11).mintPosY + 21
                     .Left = gudt項目Data(11).mintPosX + 413
 
-                    If IsNumeric(Replace(txt最終売上T.Text, "/", "")) AndAlso IsDate(Format(CInt(Replace((txt最終売上T.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CInt(Replace((txt最終売上T.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CInt(Replace((txt最終売上T.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
-                        .mclMCalender1.SelectionEnd = CDate(Format(CInt(Replace(txt最終売上T.Text, "/", "")), "0000/00/00"))
+                    If IsNumeric(Replace(txt最終売上T.Text, "/", "")) AndAlso IsDate(Format(CLng(Replace((txt最終売上T.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CLng(Replace((txt最終売上T.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CLng(Replace((txt最終売上T.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
+                        .mclMCalender1.SelectionEnd = CDate(Format(CLng(Replace(txt最終売上T.Text, "/", "")), "0000/00/00"))
                     Else
                         .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
                     End If
@@ -206,8 +206,8 @@ Partial Public Class ProductSearchForm
             End Select
         End If
 
-        ' Setting the variable to Nothing does not dispose the dialog. Refresh repaints the form
-        ' after the modal calendar closes.
+        ' Refresh repaints the form after the modal calendar closes.
+        frmMCalendar1.Dispose()
         frmMCalendar1 = Nothing
         Call Me.Refresh()
 

@@ -378,6 +378,7 @@ Partial Public Class ProductSearchForm
 
                 frmSETTEI = New FrmH0561KC_設定
                 frmSETTEI.ShowDialog()
+                frmSETTEI.Dispose()
                 frmSETTEI = Nothing
 
                 CntFP.cntsubFP_Disp(1)
@@ -478,14 +479,6 @@ Partial Public Class ProductSearchForm
 
                     End If
 
-                    If .mblnInCond1_Flag Then
-                        .Height = 500
-                        If .mblnInCond2_Flag Then
-                            .Height = 525
-                        End If
-                    End If
-
-
                     'メーカー保守
                     If intMaster = 30 Then
 
@@ -500,23 +493,29 @@ Partial Public Class ProductSearchForm
                             .mlngInCond1_To = 999999999
 
                         Else
-                            ' Both maker boxes must hold numbers here, since CInt throws on empty
-                            ' or non-numeric text and Or evaluates both sides. Equal From and To,
-                            ' or no To box in use, passes a single code with the flag off.
-                            If gudt項目Data(4).mintToTxtFlag = 0 Or CInt(txtメーカF.Text) = CInt(txtメーカT.Text) Then
+                            ' Val reads a blank maker box as 0. Equal From and To, or no To box in
+                            ' use, passes a single code with the flag off.
+                            If gudt項目Data(4).mintToTxtFlag = 0 Or CInt(Val(txtメーカF.Text)) = CInt(Val(txtメーカT.Text)) Then
                                 .mblnInCond1_Flag = False
                                 .mstrInCond1_Name = Replace(gudt項目Data(4).mstrName, "*", "")
-                                .mlngInCond1_From = CInt(txtメーカF.Text)
-                                .mlngInCond1_To = CInt(txtメーカF.Text)
+                                .mlngInCond1_From = CInt(Val(txtメーカF.Text))
+                                .mlngInCond1_To = CInt(Val(txtメーカF.Text))
                             Else
                                 .mblnInCond1_Flag = True
                                 .mstrInCond1_Name = Replace(gudt項目Data(4).mstrName, "*", "")
-                                .mlngInCond1_From = CInt(txtメーカF.Text)
-                                .mlngInCond1_To = CInt(txtメーカT.Text)
+                                .mlngInCond1_From = CInt(Val(txtメーカF.Text))
+                                .mlngInCond1_To = CInt(Val(txtメーカT.Text))
                             End If
 
                         End If
 
+                    End If
+
+                    If .mblnInCond1_Flag Then
+                        .Height = 500
+                        If .mblnInCond2_Flag Then
+                            .Height = 525
+                        End If
                     End If
 
                     gblnChk_Cancel = True
@@ -678,6 +677,7 @@ Partial Public Class ProductSearchForm
 
         End Select
 
+        OBJ.Dispose()
         OBJ = Nothing
     End Sub
 

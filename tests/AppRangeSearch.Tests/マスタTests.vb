@@ -159,6 +159,9 @@ Public Class マスタTests
         sub全項目使用(Sub()
                      subUI実行(Sub()
                                  Dim frm = fnc画面起動()
+                                 Dim exErr As Exception = Nothing
+                                 Dim hdl As New Threading.ThreadExceptionEventHandler(Sub(o, ev) exErr = ev.Exception)
+                                 AddHandler Application.ThreadException, hdl
                                  Try
                                      With frm
                                          sub範囲入力(.txt店舗F, "9", .txt店舗T, "9")
@@ -168,8 +171,15 @@ Public Class マスタTests
                                          For Each lbl In {.lbl店舗F, .lbl店舗T, .lbl商品F, .lbl商品T, .lbl品番F, .lbl品番T}
                                              Assert.Equal("", lbl.Text)
                                          Next
+                                         ' メーカー終了が空 (取消で既定値が入らなかった時): 0 と読み、名称は出さず落ちない
+                                         sub範囲入力(.txtメーカF, "1001", .txtメーカT, "1001")
+                                         .txtメーカT.Text = ""
+                                         sub範囲入力(.txt品番F, "A-100", .txt品番T, "A-100")
+                                         Assert.Null(exErr)
+                                         Assert.Equal({"", ""}, {.lbl品番F.Text, .lbl品番T.Text})
                                      End With
                                  Finally
+                                     RemoveHandler Application.ThreadException, hdl
                                      frm.Close()
                                  End Try
                              End Sub)

@@ -190,6 +190,18 @@ Public Class マスタ検索Tests
                     Assert.Equal("メーカー: 1002 ～ 1003", str条件)
                     Assert.Equal("C-100", frm.txt品番F.Text)
                     Assert.Equal("ストール", frm.lbl品番F.Text)
+                    ' 空のメーカー開始は 0 として読む (CInt("") で落ちない)
+                    frm.txtメーカF.Text = ""
+                    frm.txtメーカT.Text = "1001"
+                    frm.ActiveControl = frm.txt品番F
+                    sub画面操作(Sub() subキー(frm.txt品番F, Keys.Home),
+                             Sub(dlg)
+                                 str一覧 = fnc一覧(dlg)
+                                 str条件 = dlg.Controls.OfType(Of Label).Single(Function(l) l.Visible).Text
+                                 subキー(fnc一覧表(dlg), Keys.Escape)
+                             End Sub)
+                    Assert.Equal({"A-100 ブラウス", "A-200 カーディガン"}, str一覧)
+                    Assert.Equal("メーカー: 0 ～ 1001", str条件)
                     frm.Close()
                 End Sub)
     End Sub
