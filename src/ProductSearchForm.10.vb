@@ -198,7 +198,7 @@ Partial Public Class ProductSearchForm
             End If
 
             '範囲チェック(開始コードが終了コードより大きい場合、注意メッセージを表示する）
-            If CInt(txtメーカF.Text) > CInt(txtメーカT.Text) Then
+            If CInt(Val(txtメーカF.Text)) > CInt(txtメーカT.Text) Then
 
                 ' The comparison is numeric, so From 9 and To 10 pass. From 120 and To 45 fail,
                 ' the end label keeps its old name and focus returns to the end box.

@@ -175,6 +175,9 @@ Public Class マスタTests
                                          sub範囲入力(.txtメーカF, "1001", .txtメーカT, "1001")
                                          .txtメーカT.Text = ""
                                          sub範囲入力(.txt品番F, "A-100", .txt品番T, "A-100")
+                                         .txtメーカF.Text = ""
+                                         .txtメーカT.Focus() : subイベント処理()
+                                         .txt品番F.Focus() : subイベント処理()
                                          Assert.Null(exErr)
                                          Assert.Equal({"", ""}, {.lbl品番F.Text, .lbl品番T.Text})
                                      End With
