@@ -10,7 +10,7 @@ Partial Class ProductSearchForm
         Me.rbn売上のみ = New System.Windows.Forms.RadioButton()
         Me.lbl抽出商品 = New System.Windows.Forms.Label()
         Me.rbn商品のみ = New System.Windows.Forms.RadioButton()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lbl抽出商品数 = New System.Windows.Forms.Label()
         Me.rbn商品売上 = New System.Windows.Forms.RadioButton()
         Me.CntHP = New cntHaedPanel.cntHeadPanel()
         Me.CntFP = New cntFkeyPanel.cntFkeyPanel()
@@ -165,7 +165,7 @@ Partial Class ProductSearchForm
         Me.gbx対象範囲.Controls.Add(Me.rbn売上のみ)
         Me.gbx対象範囲.Controls.Add(Me.lbl抽出商品)
         Me.gbx対象範囲.Controls.Add(Me.rbn商品のみ)
-        Me.gbx対象範囲.Controls.Add(Me.Label1)
+        Me.gbx対象範囲.Controls.Add(Me.lbl抽出商品数)
         Me.gbx対象範囲.Controls.Add(Me.rbn商品売上)
         Me.gbx対象範囲.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.gbx対象範囲.ForeColor = System.Drawing.SystemColors.ControlText
@@ -215,18 +215,18 @@ Partial Class ProductSearchForm
         Me.rbn商品のみ.Text = "商品のみ 対象"
         Me.rbn商品のみ.UseVisualStyleBackColor = True
         '
-        'Label1
+        'lbl抽出商品数
         '
-        Me.Label1.BackColor = System.Drawing.Color.Transparent
-        Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Label1.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Label1.ForeColor = System.Drawing.Color.Red
-        Me.Label1.Location = New System.Drawing.Point(775, 16)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(114, 28)
-        Me.Label1.TabIndex = 159
-        Me.Label1.Text = "抽出商品数："
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lbl抽出商品数.BackColor = System.Drawing.Color.Transparent
+        Me.lbl抽出商品数.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbl抽出商品数.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lbl抽出商品数.ForeColor = System.Drawing.Color.Red
+        Me.lbl抽出商品数.Location = New System.Drawing.Point(775, 16)
+        Me.lbl抽出商品数.Name = "lbl抽出商品数"
+        Me.lbl抽出商品数.Size = New System.Drawing.Size(114, 28)
+        Me.lbl抽出商品数.TabIndex = 159
+        Me.lbl抽出商品数.Text = "抽出商品数："
+        Me.lbl抽出商品数.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'rbn商品売上
         '

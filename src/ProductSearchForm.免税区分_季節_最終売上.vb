@@ -27,8 +27,7 @@ Partial Public Class ProductSearchForm
                 gblnERR_On = True
             End If
 
-            Dim wCd As Integer = CInt(txt免税区分F.Text)
-            lbl免税区分F.Text = fncMenzei_Nm_Get(wCd)
+            lbl免税区分F.Text = fncMenzei_Nm_Get(CInt(txt免税区分F.Text))
 
             If gblnFromTo Then
                 txt免税区分T.Text = txt免税区分F.Text
@@ -73,8 +72,7 @@ Partial Public Class ProductSearchForm
                 txt免税区分T.Focus()
                 gblnERR_On = True
             Else
-                Dim wCd As Integer = CInt(txt免税区分T.Text)
-                lbl免税区分T.Text = fncMenzei_Nm_Get(wCd)
+                lbl免税区分T.Text = fncMenzei_Nm_Get(CInt(txt免税区分T.Text))
 
                 ' A valid range clears any reversed-range message left from an earlier attempt.
                 CntFP.mcntFPstrMsg = ""
@@ -225,8 +223,7 @@ Partial Public Class ProductSearchForm
                 gblnERR_On = True
             End If
 
-            Dim wCd As Integer = CInt(txt季節F.Text)
-            lbl季節F.Text = fncKisetu_Nm_Get(wCd)
+            lbl季節F.Text = fncKisetu_Nm_Get(CInt(txt季節F.Text))
 
             If gblnFromTo Then
                 txt季節T.Text = txt季節F.Text
@@ -264,8 +261,7 @@ Partial Public Class ProductSearchForm
                 txt季節T.Focus()
                 gblnERR_On = True
             Else
-                Dim wCd As Integer = CInt(txt季節T.Text)
-                lbl季節T.Text = fncKisetu_Nm_Get(wCd)
+                lbl季節T.Text = fncKisetu_Nm_Get(CInt(txt季節T.Text))
 
                 CntFP.mcntFPstrMsg = ""
                 CntFP.cntsubFP_Disp(5)
@@ -402,9 +398,7 @@ Partial Public Class ProductSearchForm
 
             ' Removing the slashes turns a zero-padded yyyy/mm/dd text into an eight-digit number
             ' whose numeric order matches date order.
-            Dim wSrt日付 As Integer = CInt(Replace(txt最終売上F.Text, "/", ""))
-            Dim wEnd日付 As Integer = CInt(Replace(txt最終売上T.Text, "/", ""))
-            If wSrt日付 > wEnd日付 Then
+            If CInt(Replace(txt最終売上F.Text, "/", "")) > CInt(Replace(txt最終売上T.Text, "/", "")) Then
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) Then : CntFP.mcntFPstrMsg = .mstrMsg_1 : End If
                 End With

@@ -7,7 +7,7 @@ Partial Class ProductSearchForm
     Friend WithEvents CntHP As cntHaedPanel.cntHeadPanel
     Friend WithEvents CntFP As cntFkeyPanel.cntFkeyPanel
     Friend WithEvents lblMemo1 As System.Windows.Forms.Label
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lbl抽出商品数 As System.Windows.Forms.Label
     Friend WithEvents lbl抽出商品 As System.Windows.Forms.Label
     Friend WithEvents rbn売上のみ As System.Windows.Forms.RadioButton
     Friend WithEvents Tab選択 As System.Windows.Forms.TabControl

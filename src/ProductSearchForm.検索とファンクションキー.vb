@@ -170,7 +170,7 @@ Partial Public Class ProductSearchForm
         End If
 
         'クラス
-        If gudt項目Data(5).mintFlag = 1 Then
+        If gudt項目Data(enum項目Index.CL_JN10_DAI_01_CD).mintFlag = 1 Then
             Call subGetClassNM()
             cboクラスF.DataSource = gdtbClass
             cboクラスF.DisplayMember = "NM"
@@ -197,7 +197,7 @@ Partial Public Class ProductSearchForm
         End If
 
         'カラー
-        If gudt項目Data(13).mintFlag = 1 Then
+        If gudt項目Data(enum項目Index.CL_JN14_DAI_03_CD).mintFlag = 1 Then
             Call subGetSname(8, gdtbColor)
             cboカラーF.DataSource = gdtbColor
             cboカラーF.DisplayMember = "NM"
@@ -221,7 +221,7 @@ Partial Public Class ProductSearchForm
         End If
 
         'サイズ
-        If gudt項目Data(14).mintFlag = 1 Then
+        If gudt項目Data(enum項目Index.CL_JN14_DAI_06_CD).mintFlag = 1 Then
             Call subGetSname(6, gdtbSize)
             cboサイズF.DataSource = gdtbSize
             cboサイズF.DisplayMember = "NM"
@@ -322,13 +322,13 @@ Partial Public Class ProductSearchForm
             ''****************************************************************************************
             ''***  商品一覧データ出力 START 2014.10.30
             ''****************************************************************************************
-                Dim sCount As Integer
+                Dim intCount As Integer
 
                 ' The shared form instance is reused and gets fresh arrays each time. Setting this
                 ' local to Nothing leaves the shared instance in place.
                 Dim objFrm商品抽出一覧 As Frm商品抽出一覧_KC.mFrm商品抽出一覧_KC = gFrm商品抽出一覧
 
-                sCount = gdtbSYOHN.Rows.Count
+                intCount = gdtbSYOHN.Rows.Count
 
                 objFrm商品抽出一覧.SyohnTenpoLock = gintSyohnTenpoLock
                 objFrm商品抽出一覧.項目定義_File = mstr商品抽出一覧_File
@@ -336,17 +336,17 @@ Partial Public Class ProductSearchForm
                 ' Both full-width and half-width spaces are removed from the title text.
                 objFrm商品抽出一覧.HeaderTitle = Replace(Replace(gudt項目Data(0).mstrMemo1, "　", ""), " ", "")
 
-                ' ReDim takes an upper bound, so each array gets sCount + 1 slots. Only 0 to
-                ' sCount - 1 are filled, and SYOHN_Max carries the real count. With 3 rows, SYOHN
+                ' ReDim takes an upper bound, so each array gets intCount + 1 slots. Only 0 to
+                ' intCount - 1 are filled, and SYOHN_Max carries the real count. With 3 rows, SYOHN
                 ' has 4 slots and SYOHN_Max is 3.
-                ReDim lngCD(sCount)
+                ReDim lngCD(intCount)
                 objFrm商品抽出一覧.SYOHN = lngCD
-                ReDim intCD(sCount)
+                ReDim intCD(intCount)
                 objFrm商品抽出一覧.TENPO = intCD
 
-                objFrm商品抽出一覧.SYOHN_Max = sCount
+                objFrm商品抽出一覧.SYOHN_Max = intCount
 
-                For i = 0 To sCount - 1
+                For i = 0 To intCount - 1
                     dtr = gdtbSYOHN.Rows(i)
                     ' Each row must carry TENPO and CD values. Index i of TENPO and SYOHN refers
                     ' to the same row.

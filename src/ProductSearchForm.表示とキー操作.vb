@@ -193,10 +193,8 @@ Partial Public Class ProductSearchForm
     End Sub
 
     Private Sub subCommand_処理()
-        Dim p_i As Integer
         ' Only radio group entry 2 is driven by the command, and only when its mintFlag is 1.
-        p_i = 2
-        With gudtラジオボックス項目Data(p_i)
+        With gudtラジオボックス項目Data(2)
             If .mintFlag = 1 Then
                 ' In Visual Basic an empty string compares equal to Nothing. An empty, missing,
                 ' non-numeric, zero or out-of-range command therefore selects option 6.
@@ -250,20 +248,20 @@ Partial Public Class ProductSearchForm
 
     Private Sub subTextBox_GotFocus(sender As Object, e As System.EventArgs)
         Debug.Print(System.DateTime.Now & Space(1) & "subTextBox_GotFocus：" & CType(sender, TextBox).Name)
-        Dim iInt As Integer
+        Dim int項目 As Integer
 
         ' Each item has a From and a To box, so tags pair up onto one item entry: (tag + 1) \ 2
         ' maps tags 13 and 14 (txt商品F/T) both to item 7. Slots 29 and 30 both hold txtメーカー名称,
         ' whose tag ends as 30, which still maps to item 15.
-        iInt = (CInt(CType(sender, TextBox).Tag) + 1) \ 2
+        int項目 = (CInt(CType(sender, TextBox).Tag) + 1) \ 2
         ' An item with mintTabStop 0 is passed over by moving focus forward. The flag is raised
         ' before this move, as it is before the arrow and page key moves.
-        If gudt項目Data(iInt).mintTabStop = 0 Then
+        If gudt項目Data(int項目).mintTabStop = 0 Then
             gblnChk_Cancel = True
             SelectNextControl(ActiveControl, True, True, True, True)
             Return
         Else
-            lblMemo1.Text = gudt項目Data(iInt).mstrMemo1
+            lblMemo1.Text = gudt項目Data(int項目).mstrMemo1
         End If
 
     End Sub
@@ -288,7 +286,7 @@ Partial Public Class ProductSearchForm
         lblMemo1.Text = Nothing
     End Sub
 
-    Private Sub rbn全対象_CheckedChanged(sender As Object, e As System.EventArgs) Handles rbn商品売上.CheckedChanged
+    Private Sub rbn商品売上_CheckedChanged(sender As Object, e As System.EventArgs) Handles rbn商品売上.CheckedChanged
         If rbn商品売上.Checked = True Then
             rbn商品売上.ForeColor = Color.Red
             gint処理 = 3
@@ -298,11 +296,11 @@ Partial Public Class ProductSearchForm
         End If
     End Sub
 
-    Private Sub rbn全対象_GotFocus(sender As Object, e As System.EventArgs) Handles rbn商品売上.GotFocus
+    Private Sub rbn商品売上_GotFocus(sender As Object, e As System.EventArgs) Handles rbn商品売上.GotFocus
         lblMemo1.Text = Nothing
     End Sub
 
-    Private Sub rbn顧客のみ_CheckedChanged(sender As Object, e As System.EventArgs) Handles rbn商品のみ.CheckedChanged
+    Private Sub rbn商品のみ_CheckedChanged(sender As Object, e As System.EventArgs) Handles rbn商品のみ.CheckedChanged
         If rbn商品のみ.Checked = True Then
             rbn商品のみ.ForeColor = Color.Red
             gint処理 = 1
@@ -312,7 +310,7 @@ Partial Public Class ProductSearchForm
         End If
     End Sub
 
-    Private Sub rbn顧客のみ_GotFocus(sender As Object, e As System.EventArgs) Handles rbn商品のみ.GotFocus
+    Private Sub rbn商品のみ_GotFocus(sender As Object, e As System.EventArgs) Handles rbn商品のみ.GotFocus
         lblMemo1.Text = Nothing
     End Sub
 
@@ -412,7 +410,6 @@ Partial Public Class ProductSearchForm
 
     Private Sub FrmH0561KC_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Debug.Print(System.DateTime.Now & Space(1) & "FrmH0561KC_KeyDown：")
-        Dim i As Integer
         If e.KeyCode = Keys.ShiftKey Then
             CntFP.cntsubFP_Disp(2)
         ElseIf e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then
@@ -423,8 +420,7 @@ Partial Public Class ProductSearchForm
             CntFP.cntFkey_Down_Chk(e.KeyCode - 111)
         ElseIf e.KeyCode = Keys.Home Then
             ' A control with no Tag gives 0 from CInt.
-            i = CInt(Me.ActiveControl.Tag)
-            Call subHome_Key_Down(i)
+            Call subHome_Key_Down(CInt(Me.ActiveControl.Tag))
         ElseIf e.KeyCode = Keys.Up Then
             gblnChk_Cancel = True
             SelectNextControl(ActiveControl, False, True, True, True)
@@ -479,16 +475,16 @@ Partial Public Class ProductSearchForm
         Dim drOW As DataRow
 
         '-- 該当ユーザーの該当項目の内容を取得。 --
-        Dim parents(1) As Object
+        Dim objKeys(1) As Object
 
         For i = 0 To dtbDT.Rows.Count - 1
             With dtbDT.Rows(i)
 
                 ' The Find values are converted to Integer and Long to match the key column types.
-                parents(0) = CInt(.Item("TENPO"))
-                parents(1) = CLng(.Item("CD"))
+                objKeys(0) = CInt(.Item("TENPO"))
+                objKeys(1) = CLng(.Item("CD"))
 
-                drOW = gdtbSYOHN.Rows.Find(parents)
+                drOW = gdtbSYOHN.Rows.Find(objKeys)
                 ' Only pairs not yet in the list are added, and they are flagged NEW = 1. Rows
                 ' already present keep their existing NEW value.
                 If drOW Is Nothing Then
@@ -521,7 +517,6 @@ Partial Public Class ProductSearchForm
     Private Sub Sub前回抽出取消()
         Dim i As Integer
         Dim drOW As DataRow
-        Dim kind_no As Integer
 
         ' F6 is disabled straight away, so only one undo is possible per extraction.
         gFkey(6) = False
@@ -532,8 +527,7 @@ Partial Public Class ProductSearchForm
         ' yet.
         For i = gdtbSYOHN.Rows.Count - 1 To 0 Step -1
             drOW = gdtbSYOHN.Rows(i)
-            kind_no = CInt(drOW.Item("NEW"))
-            If kind_no = 1 Then
+            If CInt(drOW.Item("NEW")) = 1 Then
                 gdtbSYOHN.Rows.RemoveAt(i)
             End If
         Next i
