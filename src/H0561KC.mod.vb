@@ -113,7 +113,7 @@ Module modH0561KC
     Public gintIni端末 As Integer
     Public gstrIni端末名称 As String
     Public glngIni担当者 As Long
-    Public gintInt複数起動 As Integer
+    Public gintIni複数起動 As Integer
     Public gstrIniオラクル As String
     Public gstrIniCSV_READ_PATH As String
     Public gstrIniCSV_READ_PATHLast As String

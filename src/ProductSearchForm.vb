@@ -51,7 +51,6 @@ Partial Public Class ProductSearchForm
     Private mstrXml画面定義_File As String
 
     Private mTxtBox As NnsTextBox.NnsTextBox
-    Private mintTag As Integer
     Private mstrCommand As String
 
     ''' <summary>

@@ -91,7 +91,7 @@ Partial Public Class ProductSearchForm
     Private Sub subCalender_Syori()
 
         Dim intFrmTag As Integer
-        Dim TextBox1 As TextBox = Nothing
+        Dim txtDate As TextBox = Nothing
         Dim pos As System.Drawing.Point
         Dim frmMCalendar1 As New FrmMCalendar.mFrmMCalendar
 
@@ -133,10 +133,10 @@ Partial Public Class ProductSearchForm
                     Else
                         ' Empty, non-date or out-of-range text opens the calendar on
                         ' gintSTART_Date instead.
-                        .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
+                        .mclMCalender1.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
                     End If
                     .Text = "年月日の選択"
-                    TextBox1 = txt登録日付F
+                    txtDate = txt登録日付F
                 End With
             Case 20
                 With frmMCalendar1
@@ -146,10 +146,10 @@ Partial Public Class ProductSearchForm
                     If IsNumeric(Replace(txt登録日付T.Text, "/", "")) AndAlso IsDate(Format(CLng(Replace((txt登録日付T.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CLng(Replace((txt登録日付T.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CLng(Replace((txt登録日付T.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CLng(Replace(txt登録日付T.Text, "/", "")), "0000/00/00"))
                     Else
-                        .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
+                        .mclMCalender1.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
                     End If
                     .Text = "年月日の選択"
-                    TextBox1 = txt登録日付T
+                    txtDate = txt登録日付T
                 End With
             Case 21
                 With frmMCalendar1
@@ -159,10 +159,10 @@ Partial Public Class ProductSearchForm
                     If IsNumeric(Replace(txt最終売上F.Text, "/", "")) AndAlso IsDate(Format(CLng(Replace((txt最終売上F.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CLng(Replace((txt最終売上F.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CLng(Replace((txt最終売上F.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CLng(Replace(txt最終売上F.Text, "/", "")), "0000/00/00"))
                     Else
-                        .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
+                        .mclMCalender1.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
                     End If
                     .Text = "年月日の選択"
-                    TextBox1 = txt最終売上F
+                    txtDate = txt最終売上F
                 End With
             Case 22
                 With frmMCalendar1
@@ -172,18 +172,18 @@ Partial Public Class ProductSearchForm
                     If IsNumeric(Replace(txt最終売上T.Text, "/", "")) AndAlso IsDate(Format(CLng(Replace((txt最終売上T.Text), "/", "")), "0000/00/00")) = True AndAlso CDate(Format(CLng(Replace((txt最終売上T.Text), "/", "")), "0000/00/00")) >= CDate("1900/01/01") AndAlso CDate(Format(CLng(Replace((txt最終売上T.Text), "/", "")), "0000/00/00")) <= CDate("9998/12/31") Then
                         .mclMCalender1.SelectionEnd = CDate(Format(CLng(Replace(txt最終売上T.Text, "/", "")), "0000/00/00"))
                     Else
-                        .mclMCalender1.SelectionEnd = CDate(Format(Int(gintSTART_Date), "0000/00/00"))
+                        .mclMCalender1.SelectionEnd = CDate(Format(gintSTART_Date, "0000/00/00"))
                     End If
                     .Text = "年月日の選択"
-                    TextBox1 = txt最終売上T
+                    txtDate = txt最終売上T
                 End With
         End Select
 
-        ' TextBox1 is set for tags 19 to 22, so the Top and Left set above are then overridden.
+        ' txtDate is set for tags 19 to 22, so the Top and Left set above are then overridden.
         ' The calendar opens just under the field's bottom-left corner in screen coordinates.
-        If TextBox1 IsNot Nothing Then
-            pos = New System.Drawing.Point(0, TextBox1.Height)
-            pos = TextBox1.PointToScreen(pos)
+        If txtDate IsNot Nothing Then
+            pos = New System.Drawing.Point(0, txtDate.Height)
+            pos = txtDate.PointToScreen(pos)
             frmMCalendar1.Location = pos
         End If
         frmMCalendar1.ShowDialog()
@@ -249,15 +249,13 @@ Partial Public Class ProductSearchForm
     Public Sub subタグ処理()
 
         ' The active control's tag must convert to Integer, since CInt throws on non-numeric text.
-        mintTag = CInt(Me.ActiveControl.Tag)
-        Call subHome_Key_Down(mintTag)
+        Call subHome_Key_Down(CInt(Me.ActiveControl.Tag))
 
     End Sub
 
     Private Sub subGetTenpoNM()
 
         Dim DataColumnList As DataColumn()
-        Dim strWhere As String = Nothing
         ReDim DataColumnList(0)
         ' CD is made the primary key so names can be found by code with Rows.Find. Columns.Add
         ' throws if a CD column already exists, so each table can be set up only once.
@@ -276,7 +274,6 @@ Partial Public Class ProductSearchForm
     Private Sub subGetBumonNM()
 
         Dim DataColumnList As DataColumn()
-        Dim strWhere As String = Nothing
         ReDim DataColumnList(0)
         DataColumnList(0) = gdtbBumon.Columns.Add("CD", GetType(System.Int32))
         gdtbBumon.PrimaryKey = DataColumnList
@@ -290,7 +287,6 @@ Partial Public Class ProductSearchForm
     Private Sub subGetSiireNM()
 
         Dim DataColumnList As DataColumn()
-        Dim strWhere As String = Nothing
         ReDim DataColumnList(0)
         DataColumnList(0) = gdtbSiire.Columns.Add("CD", GetType(System.Int32))
         gdtbSiire.PrimaryKey = DataColumnList
@@ -304,7 +300,6 @@ Partial Public Class ProductSearchForm
     Private Sub subGetMakerNM()
 
         Dim DataColumnList As DataColumn()
-        Dim strWhere As String = Nothing
         ReDim DataColumnList(0)
         DataColumnList(0) = gdtbMaker.Columns.Add("CD", GetType(System.Int32))
         gdtbMaker.PrimaryKey = DataColumnList
@@ -318,7 +313,6 @@ Partial Public Class ProductSearchForm
     Private Sub subGetClassNM()
 
         Dim DataColumnList As DataColumn()
-        Dim strWhere As String = Nothing
         ReDim DataColumnList(0)
         DataColumnList(0) = gdtbClass.Columns.Add("CD", GetType(System.Int32))
         gdtbClass.PrimaryKey = DataColumnList
@@ -332,7 +326,6 @@ Partial Public Class ProductSearchForm
     Private Sub subGetHinbanNM()
 
         Dim DataColumnList As DataColumn()
-        Dim strWhere As String = Nothing
         ' Only the schema is built here. Rows are loaded per maker by subGetHinbanNM_GET.
         ReDim DataColumnList(0)
         ' Item numbers are keyed by a String code, unlike the Int32 or Int64 codes in the other
@@ -364,7 +357,6 @@ Partial Public Class ProductSearchForm
     Private Sub subGetTantoNM()
 
         Dim DataColumnList As DataColumn()
-        Dim strWhere As String = Nothing
         ReDim DataColumnList(0)
         ' Staff codes use Int64, which allows wider values than the Int32 codes of store,
         ' department, supplier, maker and class.
@@ -377,19 +369,18 @@ Partial Public Class ProductSearchForm
         End With
     End Sub
 
-    Private Sub subGetSname(ByVal inMain As Integer, ByRef DataTable As DataTable)
+    Private Sub subGetSname(ByVal intMain As Integer, ByRef DataTable As DataTable)
 
         Dim DataColumnList As DataColumn()
-        Dim strWhere As String = Nothing
         ReDim DataColumnList(0)
-        ' Name codes are Int64, and inMain is stored on gobjSName before the fill.
+        ' Name codes are Int64, and intMain is stored on gobjSName before the fill.
         DataColumnList(0) = DataTable.Columns.Add("CD", GetType(System.Int64))
         DataTable.PrimaryKey = DataColumnList
         DataTable.Columns.Add("NM", GetType(System.String))
 
         With gobjSName
             .mintKaisya = gintIni会社
-            .mintMain = inMain
+            .mintMain = intMain
             Call .fncSNAME_DataTable_Get_NM(DataTable)
         End With
     End Sub
@@ -415,13 +406,13 @@ Partial Public Class ProductSearchForm
         MenzeiKbn(3, 0) = "9"
         MenzeiKbn(3, 1) = "部門に準ずる"
 
-        Dim intLop As Integer
-        For intLop = 0 To MenzeiKbn.GetLength(0) - 1
+        Dim intLoop As Integer
+        For intLoop = 0 To MenzeiKbn.GetLength(0) - 1
             Dim drNew As DataRow = DataTable.NewRow()
 
             ' The string code is stored in the Int32 CD column, so each code must be numeric text.
-            drNew("CD") = MenzeiKbn(intLop, 0)
-            drNew("NM") = MenzeiKbn(intLop, 1)
+            drNew("CD") = MenzeiKbn(intLoop, 0)
+            drNew("NM") = MenzeiKbn(intLoop, 1)
 
             DataTable.Rows.Add(drNew)
         Next

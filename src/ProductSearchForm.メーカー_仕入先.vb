@@ -14,7 +14,7 @@ Partial Public Class ProductSearchForm
 #End If
 
         '移動先座標の設定
-        cboサイズT.SetBounds(gudt項目Data(14).mintPosX + 413, gudt項目Data(14).mintPosY, 20, 20)
+        cboサイズT.SetBounds(gudt項目Data(enum項目Index.CL_JN14_DAI_06_CD).mintPosX + 413, gudt項目Data(enum項目Index.CL_JN14_DAI_06_CD).mintPosY, 20, 20)
         cboサイズT.Refresh()
 
         'ｺﾝﾄﾛｰﾙのフォーカスを取得
@@ -39,7 +39,7 @@ Partial Public Class ProductSearchForm
             txtサイズF.Text = Format(CInt(.Item("CD")), "####0")
             lblサイズF.Text = fncSize_Nm_Get(CInt(.Item("CD")))
             'コピーフラグ(ON)の場合
-            If gudt項目Data(14).mintCopyFlag = 1 Then
+            If gudt項目Data(enum項目Index.CL_JN14_DAI_06_CD).mintCopyFlag = 1 Then
                 'サイズ
                 txtサイズT.Text = txtサイズF.Text
                 lblサイズT.Text = lblサイズF.Text

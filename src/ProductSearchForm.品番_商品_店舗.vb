@@ -5,12 +5,12 @@ Partial Public Class ProductSearchForm
     '   品番Toコードエリア Fromの値を参照  (名称付与)
     '----------------------------------------------------------------------------
     Private Sub txt品番T_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txt品番T.LostFocus
-        Dim lngMakerF As Integer
-        Dim lngMakerT As Integer
+        Dim intMakerF As Integer
+        Dim intMakerT As Integer
 
         '-- From-To時の入力チェックの負荷軽減用 20150312
-        lngMakerF = CInt(Val(txtメーカF.Text))
-        lngMakerT = CInt(Val(txtメーカT.Text))
+        intMakerF = CInt(Val(txtメーカF.Text))
+        intMakerT = CInt(Val(txtメーカT.Text))
 
         ' Debug.Print is compiled only into builds that define DEBUG.
         Debug.Print(Now & Space(1) & "txt品番T_LostFocus:" & gblnChk_Cancel)
@@ -67,8 +67,8 @@ Partial Public Class ProductSearchForm
 
                 ' The 品番 name is looked up only when the From and To makers are equal, using that
                 ' maker code.
-                If lngMakerF = lngMakerT Then
-                    lbl品番T.Text = fncHinban_Nm_Get(lngMakerF, strHinban)
+                If intMakerF = intMakerT Then
+                    lbl品番T.Text = fncHinban_Nm_Get(intMakerF, strHinban)
                 End If
 
                 CntFP.mcntFPstrMsg = ""
@@ -132,19 +132,19 @@ Partial Public Class ProductSearchForm
     '----------------------------------------------------------------------------
     Private Sub cbo品番F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) _
      Handles cbo品番F.DropDown
-        Dim lngMakerF As Integer
-        Dim lngMakerT As Integer
+        Dim intMakerF As Integer
+        Dim intMakerT As Integer
 
         '-- 負荷軽減用 20150312
-        lngMakerF = CInt(Val(txtメーカF.Text))
+        intMakerF = CInt(Val(txtメーカF.Text))
         ' As in 品番To's LostFocus, Val reads a blank maker box as 0.
-        lngMakerT = CInt(Val(txtメーカT.Text))
+        intMakerT = CInt(Val(txtメーカT.Text))
 
         Debug.Print(Now & Space(1) & "cbo品番F_DropDown:")
         ' The 品番 list is filled only when both makers are equal. Different makers leave it empty.
-        If lngMakerF = lngMakerT Then
+        If intMakerF = intMakerT Then
             '-- コンボ表示の必要があればセット
-            Call subGetHinbanNM_GET(lngMakerF)
+            Call subGetHinbanNM_GET(intMakerF)
 
             ' The combo is widened to 146 px while the list is open. X offset 120 plus width 146
             ' puts the right edge at 266, next to where the 20 px button sits when closed (245 +
@@ -180,19 +180,19 @@ Partial Public Class ProductSearchForm
     '----------------------------------------------------------------------------
     Private Sub cbo品番T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) _
      Handles cbo品番T.DropDown
-        Dim lngMakerF As Integer
-        Dim lngMakerT As Integer
+        Dim intMakerF As Integer
+        Dim intMakerT As Integer
 
         '-- 負荷軽減用
-        lngMakerF = CInt(Val(txtメーカF.Text))
-        lngMakerT = CInt(Val(txtメーカT.Text))
+        intMakerF = CInt(Val(txtメーカF.Text))
+        intMakerT = CInt(Val(txtメーカT.Text))
 
         Debug.Print(Now & Space(1) & "cbo品番T_DropDown:")
 
         '-- メーカーコードが同じならば
-        If lngMakerF = lngMakerT Then
+        If intMakerF = intMakerT Then
             '-- コンボ表示の必要があればセット
-            Call subGetHinbanNM_GET(lngMakerF)
+            Call subGetHinbanNM_GET(intMakerF)
 
             '-- コンボ幅調整
             cbo品番T.SetBounds(gudt項目Data(12).mintPosX + 288, gudt項目Data(12).mintPosY, 146, 20)

@@ -74,7 +74,7 @@ Partial Public Class ProductSearchForm
                                                       & " AND " & CInt(Me.txtメーカT.Text)
                             End If
 
-                        Case 5 'クラス
+                        Case enum項目Index.CL_JN10_DAI_01_CD 'クラス
                             If CInt(Me.txtクラスF.Text) = 0 And CInt(Me.txtクラスT.Text) = 9999 Then
                             ElseIf CInt(Me.txtクラスF.Text) = CInt(Me.txtクラスT.Text) Or .mintToTxtFlag = 0 Then
                                 STR_WHERE = STR_WHERE & " AND  A.CLASS = " & CInt(Me.txtクラスF.Text)
@@ -171,7 +171,7 @@ Partial Public Class ProductSearchForm
                                                       & " AND '" & Replace(Me.txt品番T.Text, "'", "''") & "'"
                             End If
 
-                        Case 13 'カラー
+                        Case enum項目Index.CL_JN14_DAI_03_CD 'カラー
                             If CInt(Me.txtカラーF.Text) = 0 And CInt(Me.txtカラーT.Text) = 9999 Then
                             ElseIf CInt(Me.txtカラーF.Text) = CInt(Me.txtカラーT.Text) Or .mintToTxtFlag = 0 Then
                                 STR_WHERE = STR_WHERE & " AND  A.COLONO = " & CInt(Me.txtカラーF.Text)
@@ -181,7 +181,7 @@ Partial Public Class ProductSearchForm
                                                       & " AND " & CInt(Me.txtカラーT.Text)
                             End If
 
-                        Case 14 'サイズ
+                        Case enum項目Index.CL_JN14_DAI_06_CD 'サイズ
                             If CInt(Me.txtサイズF.Text) = 0 And CInt(Me.txtサイズT.Text) = 9999 Then
                             ElseIf CInt(Me.txtサイズF.Text) = CInt(Me.txtサイズT.Text) Or .mintToTxtFlag = 0 Then
                                 STR_WHERE = STR_WHERE & " AND  A.SIZENO = " & CInt(Me.txtサイズF.Text)

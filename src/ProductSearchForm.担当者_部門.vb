@@ -39,9 +39,7 @@ Partial Public Class ProductSearchForm
                     gblnERR_On = True
                 End With
             Else
-                Dim lngTanto As Integer
-                lngTanto = CInt(txt担当者T.Text)
-                Me.lbl担当者T.Text = fncTanto_Nm_Get(lngTanto)
+                Me.lbl担当者T.Text = fncTanto_Nm_Get(CInt(txt担当者T.Text))
 
                 CntFP.mcntFPstrMsg = ""
                 CntFP.cntsubFP_Disp(5)
@@ -64,7 +62,7 @@ Partial Public Class ProductSearchForm
         Debug.Print(Now & Space(1) & "txt担当者F_KeyDown:")
 
         ' Enter with a nonzero From sets gblnFromTo. Empty text, "0" or text that Val reads as 0
-        ' leaves it unset. The flag is read and cleared in txt部門F_LostFocus.
+        ' leaves it unset. The flag is read and cleared in txt担当者F_LostFocus.
         If gudt項目Data(8).mintCopyFlag = 1 Then
             If e.KeyCode = Keys.Enter Then
                 If Me.txt担当者F.Text = Nothing Then
@@ -285,17 +283,17 @@ Partial Public Class ProductSearchForm
     '<remarks></remarks>
     Public Function fncBumon_Nm_Get(ByVal intCd As Integer) As String
 
-        Dim strSearchKey(0) As Object
+        Dim objKey(0) As Object
         Dim drMATCH As DataRow
         Dim strName As String = Nothing
 
         ' Names are only looked up when item 2's flag is 1. Otherwise, and when no row matches,
         ' Nothing is returned.
         If gudt項目Data(2).mintFlag = 1 Then   '選択なしを考慮
-            strSearchKey(0) = intCd
+            objKey(0) = intCd
             ' Rows.Find needs a primary key on gdtbBumon, searched with the code as its single key
             ' value.
-            drMATCH = gdtbBumon.Rows.Find(strSearchKey)
+            drMATCH = gdtbBumon.Rows.Find(objKey)
             If drMATCH Is Nothing Then
                 '該当なし
             Else
@@ -332,7 +330,6 @@ Partial Public Class ProductSearchForm
         gblnERR_On = False
         gconCONTROL = Me.ActiveControl
 
-        Dim lngBumon As Integer
         If gblnChk_Cancel = True Or txt部門F.NnsErrValue = True Then
 
         Else
@@ -343,8 +340,7 @@ Partial Public Class ProductSearchForm
                 gblnERR_On = True
             End If
 
-            lngBumon = CInt(txt部門F.Text)
-            Me.lbl部門F.Text = fncBumon_Nm_Get(lngBumon)
+            Me.lbl部門F.Text = fncBumon_Nm_Get(CInt(txt部門F.Text))
 
             ' Set by Enter in a From box. It copies From into To so one code forms the whole
             ' range.
@@ -407,9 +403,7 @@ Partial Public Class ProductSearchForm
                     gblnERR_On = True
                 End With
             Else
-                Dim lngBumon As Integer
-                lngBumon = CInt(txt部門T.Text)
-                Me.lbl部門T.Text = fncBumon_Nm_Get(lngBumon)
+                Me.lbl部門T.Text = fncBumon_Nm_Get(CInt(txt部門T.Text))
 
                 ' A valid range clears any earlier range message from the function key panel.
                 CntFP.mcntFPstrMsg = ""

@@ -277,7 +277,6 @@ Partial Public Class ProductSearchForm
     ''' Handles function-key presses from the key panel; e is the key number.
     ''' </summary>
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
-        Dim strERR_MSG As String
         Dim dtr As DataRow
         Dim i As Integer
 
@@ -286,7 +285,6 @@ Partial Public Class ProductSearchForm
 
         Debug.Print(Now & Space(1) & "CntFP_cntFkey_Down：" & gblnERR_On)
 
-        strERR_MSG = ""
         CntFP.mcntFPstrMsg = ""
         CntFP.cntsubFP_Disp(5)
 

@@ -281,7 +281,7 @@ Partial Public Class ProductSearchForm
                     End If
                 ' Same layout, tab rule and visibility rule as Case 1, with combos and info
                 ' labels. The To side is shown only when mintToTxtFlag is 1.
-                Case 5
+                Case enum項目Index.CL_JN10_DAI_01_CD
                     If gudt項目Data(i).mintFlag = 1 Then
 
                         lblクラス.Text = gudt項目Data(i).mstrName 'ラベル名称
@@ -661,7 +661,7 @@ Partial Public Class ProductSearchForm
                     End If
                 ' Same layout, tab rule and visibility rule as Case 1, with combos and info
                 ' labels. The To side is shown only when mintToTxtFlag is 1.
-                Case 13
+                Case enum項目Index.CL_JN14_DAI_03_CD
                     If gudt項目Data(i).mintFlag = 1 Then
 
                         lblカラー.Text = gudt項目Data(i).mstrName 'ラベル名称
@@ -715,7 +715,7 @@ Partial Public Class ProductSearchForm
                     End If
                 ' Same layout, tab rule and visibility rule as Case 1, with combos and info
                 ' labels. The To side is shown only when mintToTxtFlag is 1.
-                Case 14
+                Case enum項目Index.CL_JN14_DAI_06_CD
                     If gudt項目Data(i).mintFlag = 1 Then
 
                         lblサイズ.Text = gudt項目Data(i).mstrName 'ラベル名称

@@ -125,13 +125,8 @@ Partial Public Class ProductSearchForm
     '******************************************************************************
     Function Fnc商品_MakeSQL() As String
         Dim strSQL As String = vbNullString
-        Dim strTENPO As String = vbNullString
-        Dim blnFROMTO As Boolean
-        Dim blnFlgTENPO As Boolean
         Dim blnFlgMAKER As Boolean
 
-        blnFROMTO = True
-        blnFlgTENPO = False
         blnFlgMAKER = False
 
         'メーカー

@@ -52,7 +52,6 @@ Partial Public Class ProductSearchForm
     ' 備考      : 
     '---------------------------------------------------------------------------
     Private Sub mFrmH0561KC_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim pCol(0) As DataColumn               ''ワーク用データカラム
         Debug.Print(Now & Space(1) & "FrmH0561KC_Load")
         gstrVER = "Ver " & ProductVersion
 
@@ -139,7 +138,7 @@ Partial Public Class ProductSearchForm
         gintIni端末 = gobjCommDB.Xml初期設定.Xml端末
         gstrIni端末名称 = gobjCommDB.Xml初期設定.Xml端末名称
         glngIni担当者 = gobjCommDB.Xml初期設定.Xml担当者
-        gintInt複数起動 = gobjCommDB.Xml初期設定.Xml複数起動
+        gintIni複数起動 = gobjCommDB.Xml初期設定.Xml複数起動
         gstrIniオラクル = gobjCommDB.Xml初期設定.Xmlオラクル
         gstrIniCSV_READ_PATH = gobjCommDB.Xml初期設定.XmlCSV_READ_PATH
         gstrIniCSV_READ_PATHLast = gobjCommDB.Xml初期設定.XmlCSV_READ_PATHLast

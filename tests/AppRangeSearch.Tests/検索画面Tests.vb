@@ -40,7 +40,7 @@ Public Module 検索画面操作
 
     'キー入力 (PreProcessMessage → WndProc: 実際のキーと同じ順で KeyPreview・AcceptButton を通る)
     Public Sub subキー(ByVal ctl As Control, ByVal key As Keys)
-        Dim m As Message = Message.Create(ctl.Handle, &H100, New IntPtr(CInt(key)), IntPtr.Zero)
+        Dim m As Message = Message.Create(ctl.Handle, &H100, New IntPtr(key), IntPtr.Zero)
         If ctl.PreProcessMessage(m) Then Return
         GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, New Object() {m})
     End Sub
